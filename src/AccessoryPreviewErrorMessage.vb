@@ -1,0 +1,23 @@
+Public Class AccessoryPreviewErrorMessage
+    Inherits NetworkMessage
+
+    Public Property ProtocolID As Integer
+    Private _isInitialized As Boolean
+    Public errorr As UInteger
+
+    Sub New()
+    End Sub
+
+    Public Overridable Sub Init()
+    End Sub
+
+    Public Overridable Sub Deserialize(ByVal _param1 As BigEndianReader)
+        Me.deserializeAs_AccessoryPreviewErrorMessage(_param1)
+    End Sub
+
+    Public Overridable Sub deserializeAs_AccessoryPreviewErrorMessage(ByVal _param1 As BigEndianReader)
+        ' The code arrives as a variable-length unsigned short and is widened into the UInteger.
+        Me.errorr = _param1.ReadVarUhShort
+    End Sub
+
+End Class

@@ -1,0 +1,8 @@
+Public Class BasicLatencyStatsRequestMessage
+Inherits NetworkMessage
+
+
+Public Property ProtocolID As Integer
+
+
+End Class

@@ -1,0 +1,8 @@
+Public Class BasicNoOperationMessage
+Inherits NetworkMessage
+
+
+Public Property ProtocolID As Integer
+
+
+End Class

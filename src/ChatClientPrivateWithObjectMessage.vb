@@ -1,0 +1,11 @@
+Public Class ChatClientPrivateWithObjectMessage
+    Inherits ChatClientPrivateMessage
+
+    ''' <summary>
+    ''' Hides ChatClientPrivateMessage.ProtocolID when accessed through this type.
+    ''' </summary>
+    Public Property ProtocolID As Integer
+
+    Private _isInitialized As Boolean
+    Public objectts As List(Of ObjectItem)
+End Class

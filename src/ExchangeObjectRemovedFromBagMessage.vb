@@ -1,0 +1,21 @@
+''' <summary>
+''' objecttUID is UInteger. Converting a negative Integer into it throws OverflowException under
+''' default overflow checks.
+''' </summary>
+Public Class ExchangeObjectRemovedFromBagMessage
+    Inherits ExchangeObjectMessage
+
+#Region " Fields "
+
+    Public Shadows Property ProtocolID As Integer
+
+    Private _isInitialized As Boolean
+
+    ''' <summary>
+    ''' Gets or sets the protocol message fields.
+    ''' </summary>
+    Public objecttUID As UInteger
+
+#End Region
+
+End Class

@@ -1,0 +1,21 @@
+''' <summary>
+''' objecttUID is a list of UInteger here, not the single value used in
+''' ExchangeObjectRemovedMessage.
+''' </summary>
+Public Class ExchangeObjectsRemovedMessage
+    Inherits ExchangeObjectMessage
+
+#Region " Fields "
+
+    Public Shadows Property ProtocolID As Integer
+
+    Private _isInitialized As Boolean
+
+    ''' <summary>
+    ''' Gets or sets the protocol message fields.
+    ''' </summary>
+    Public objecttUID As List(Of UInteger)
+
+#End Region
+
+End Class

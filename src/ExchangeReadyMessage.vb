@@ -1,0 +1,21 @@
+''' <summary>
+''' ready defaults to False and steep to 0 until assigned.
+''' </summary>
+Public Class ExchangeReadyMessage
+    Inherits NetworkMessage
+
+#Region " Fields "
+
+    Public Property ProtocolID As Integer
+
+    Private _isInitialized As Boolean
+
+    ''' <summary>
+    ''' Gets or sets the protocol message fields.
+    ''' </summary>
+    Public ready As Boolean
+    Public steep As UInteger
+
+#End Region
+
+End Class

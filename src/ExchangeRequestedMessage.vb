@@ -1,0 +1,20 @@
+''' <summary>
+''' Base of ExchangeRequestedTradeMessage. exchangeType defaults to 0.
+''' </summary>
+Public Class ExchangeRequestedMessage
+    Inherits NetworkMessage
+
+#Region " Fields "
+
+    Public Property ProtocolID As Integer
+
+    Private _isInitialized As Boolean
+
+    ''' <summary>
+    ''' Gets or sets the protocol message fields.
+    ''' </summary>
+    Public exchangeType As Integer
+
+#End Region
+
+End Class

@@ -1,0 +1,20 @@
+''' <summary>
+''' objecttInfo is a single ObjectItemToSell and is Nothing until assigned.
+''' </summary>
+Public Class ExchangeShopStockMovementUpdateedMessage
+    Inherits NetworkMessage
+
+#Region " Fields "
+
+    Public Property ProtocolID As Integer
+
+    Private _isInitialized As Boolean
+
+    ''' <summary>
+    ''' Gets or sets the protocol message fields.
+    ''' </summary>
+    Public objecttInfo As ObjectItemToSell
+
+#End Region
+
+End Class

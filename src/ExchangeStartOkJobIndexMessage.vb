@@ -1,0 +1,20 @@
+''' <summary>
+''' jobs holds UInteger values and is Nothing until assigned.
+''' </summary>
+Public Class ExchangeStartOkJobIndexMessage
+    Inherits NetworkMessage
+
+#Region " Fields "
+
+    Public Property ProtocolID As Integer
+
+    Private _isInitialized As Boolean
+
+    ''' <summary>
+    ''' Gets or sets the protocol message fields.
+    ''' </summary>
+    Public jobs As List(Of UInteger)
+
+#End Region
+
+End Class

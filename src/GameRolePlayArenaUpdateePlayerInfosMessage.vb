@@ -1,0 +1,12 @@
+Public Class GameRolePlayArenaUpdateePlayerInfosMessage
+        Inherits NetworkMessage
+
+        Public Property ProtocolID As Integer
+        Private _isInitialized As Boolean
+
+        ''' <summary>
+        ''' solo is a reference and may be Nothing; the WithTeam subclass adds team.
+        ''' </summary>
+        Public solo As ArenaRankInfos
+
+    End Class

@@ -1,0 +1,13 @@
+Public Class GameRolePlayDelayedObjectUseMessage
+        Inherits GameRolePlayDelayedActionMessage
+
+        ''' <summary>
+        ''' Shadows: a GameRolePlayDelayedActionMessage reference reads the base ProtocolID, not
+        ''' this one.
+        ''' </summary>
+        Public Shadows Property ProtocolID As Integer
+        Private _isInitialized As Boolean
+
+        Public objecttGID As UInteger
+
+    End Class

@@ -1,0 +1,15 @@
+Imports System.Collections.Generic
+
+Public Class GameRolePlayMerchantInformations
+        Inherits GameRolePlayNamedActorInformations
+
+        Public Shadows Property ProtocolID As Integer
+
+        Public sellType As UInteger
+
+        ''' <summary>
+        ''' optionns may be Nothing or empty; check it before iterating. name is inherited.
+        ''' </summary>
+        Public optionns As List(Of HumanOption)
+
+    End Class

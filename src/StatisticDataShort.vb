@@ -1,0 +1,9 @@
+Public Class StatisticDataShort
+    Inherits StatisticData
+    ''' <summary>
+    ''' Shadows hides the base ProtocolID, so reading through a StatisticData reference gets the
+    ''' base property.
+    ''' </summary>
+    Public Shadows Property ProtocolID As Integer
+    Public value As Integer
+End Class

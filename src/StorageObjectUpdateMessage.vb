@@ -1,0 +1,10 @@
+Public Class StorageObjectUpdateMessage
+    Inherits NetworkMessage
+    Public Property ProtocolID As Integer
+    Private _isInitialized As Boolean = False
+
+    ''' <summary>
+    ''' objectt is Nothing until assigned, so check it before reading its fields.
+    ''' </summary>
+    Public objectt As ObjectItem
+End Class

@@ -1,0 +1,10 @@
+Public Class SymbioticObjectErrorMessage
+    Inherits ObjectErrorMessage
+    Public Property ProtocolID As Integer
+    Private _isInitialized As Boolean = False
+
+    ''' <summary>
+    ''' This class adds errorrCode on top of the fields it inherits from ObjectErrorMessage.
+    ''' </summary>
+    Public errorrCode As Integer
+End Class
