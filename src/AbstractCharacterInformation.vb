@@ -1,0 +1,3 @@
+Public Class AbstractCharacterInformation
+    Inherits NetworkType
+End Class

@@ -1,0 +1,3 @@
+Public Class AbstractCharacterToRefurbishInformation
+    Inherits NetworkType
+End Class

@@ -1,0 +1,3 @@
+Public Class ActorAlignmentInformations
+    Inherits NetworkType
+End Class

@@ -1,0 +1,3 @@
+Public Class ActorOrientation
+    Inherits NetworkType
+End Class

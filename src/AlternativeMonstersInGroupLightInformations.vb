@@ -1,0 +1,3 @@
+Public Class AlternativeMonstersInGroupLightInformations
+    Inherits NetworkType
+End Class

@@ -1,0 +1,3 @@
+Public Class ArenaRankInfos
+    Inherits NetworkType
+End Class

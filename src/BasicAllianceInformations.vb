@@ -1,0 +1,3 @@
+Public Class BasicAllianceInformations
+    Inherits AbstractSocialGroupInfos
+End Class

@@ -1,0 +1,3 @@
+Public Class BasicCharactersListMessage
+    Inherits NetworkMessage
+End Class

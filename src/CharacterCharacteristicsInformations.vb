@@ -1,0 +1,3 @@
+Public Class CharacterCharacteristicsInformations
+    Inherits NetworkType
+End Class

@@ -1,0 +1,3 @@
+Public Class ChatServerMessage
+    Inherits ChatAbstractServerMessage
+End Class

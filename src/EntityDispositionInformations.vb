@@ -1,0 +1,3 @@
+Public Class EntityDispositionInformations
+    Inherits NetworkType
+End Class

@@ -1,0 +1,3 @@
+Public Class FightOptionsInformations
+    Inherits NetworkType
+End Class

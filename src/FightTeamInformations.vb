@@ -1,0 +1,3 @@
+Public Class FightTeamInformations
+    Inherits NetworkType
+End Class

@@ -1,0 +1,3 @@
+Public Class FightTeamLightInformations
+    Inherits NetworkType
+End Class

@@ -1,0 +1,3 @@
+Public Class GameContextActorInformations
+    Inherits NetworkType
+End Class

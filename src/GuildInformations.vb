@@ -1,0 +1,3 @@
+Public Class GuildInformations
+    Inherits BasicGuildInformations
+End Class

@@ -1,0 +1,3 @@
+Public Class HumanOption
+    Inherits NetworkType
+End Class

@@ -1,0 +1,3 @@
+Public Class InventoryContentMessage
+    Inherits NetworkMessage
+End Class

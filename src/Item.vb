@@ -1,0 +1,6 @@
+''' <summary>
+''' Base of SpellItem, GoldItem and ObjectItem.
+''' </summary>
+Public Class Item
+    Inherits NetworkType
+End Class

@@ -1,0 +1,3 @@
+Public Class MonsterBoosts
+    Inherits NetworkType
+End Class

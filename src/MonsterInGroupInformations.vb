@@ -1,0 +1,3 @@
+Public Class MonsterInGroupInformations
+    Inherits NetworkType
+End Class

@@ -1,0 +1,3 @@
+Public Class MonsterInGroupLightInformations
+    Inherits NetworkType
+End Class

@@ -1,0 +1,3 @@
+Public Class MountClientData
+    Inherits NetworkType
+End Class

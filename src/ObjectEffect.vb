@@ -1,0 +1,3 @@
+Public Class ObjectEffect
+    Inherits NetworkType
+End Class

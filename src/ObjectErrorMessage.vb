@@ -1,0 +1,3 @@
+Public Class ObjectErrorMessage
+    Inherits NetworkMessage
+End Class

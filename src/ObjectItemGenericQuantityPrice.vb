@@ -1,0 +1,3 @@
+Public Class ObjectItemGenericQuantityPrice
+    Inherits NetworkType
+End Class

@@ -1,0 +1,3 @@
+Public Class ObjectItemInformationWithQuantity
+    Inherits NetworkType
+End Class

@@ -1,0 +1,3 @@
+Public Class ObjectItemToSell
+    Inherits NetworkType
+End Class

@@ -1,0 +1,3 @@
+Public Class ObjectItemToSellInBid
+    Inherits NetworkType
+End Class

@@ -1,0 +1,3 @@
+Public Class ObjectItemToSellInHumanVendorShop
+    Inherits NetworkType
+End Class

@@ -1,0 +1,3 @@
+Public Class ObjectItemToSellInNpcShop
+    Inherits NetworkType
+End Class

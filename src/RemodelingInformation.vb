@@ -1,0 +1,3 @@
+Public Class RemodelingInformation
+    Inherits NetworkType
+End Class

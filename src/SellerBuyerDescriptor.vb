@@ -1,0 +1,3 @@
+Public Class SellerBuyerDescriptor
+    Inherits NetworkType
+End Class

@@ -1,0 +1,3 @@
+Public Class SocialNoticeMessage
+    Inherits NetworkMessage
+End Class

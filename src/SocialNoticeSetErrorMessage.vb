@@ -1,0 +1,3 @@
+Public Class SocialNoticeSetErrorMessage
+    Inherits NetworkMessage
+End Class

@@ -1,0 +1,3 @@
+Public Class SocialNoticeSetRequestMessage
+    Inherits NetworkMessage
+End Class
