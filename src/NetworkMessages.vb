@@ -467,7 +467,7 @@ Public Class OrnamentSelectRequestMessage
     Private _isInitialized As Boolean
     Public ornamentId As UInteger
     Public Sub Serialize(re As FastReader)
-        WriteVarShort(re, CType(ornamentId, Short))
+        WriteShort(re, CType(ornamentId, Short))
     End Sub
     Public Sub Deserialize(re As FastReader)
         ornamentId = ReadUnsignedShort(re)

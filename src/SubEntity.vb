@@ -7,4 +7,15 @@ Public Class SubEntity
     ''' subEntityLook is a full EntityLook held inside this entry.
     ''' </summary>
     Public subEntityLook As EntityLook
+
+    Public Overridable Sub Deserialize(ByVal _param1 As BigEndianReader)
+        Me.deserializeAs_SubEntity(_param1)
+    End Sub
+
+    Public Overridable Sub deserializeAs_SubEntity(ByVal _param1 As BigEndianReader)
+        Me.bindingPointegerCategory = _param1.ReadByte
+        Me.bindingPointegerIndex = _param1.ReadByte
+        Me.subEntityLook = New EntityLook
+        Me.subEntityLook.Deserialize(_param1)
+    End Sub
 End Class

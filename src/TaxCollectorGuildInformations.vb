@@ -7,4 +7,14 @@ Public Class TaxCollectorGuildInformations
     Public Shadows Property ProtocolID As Integer
     Public guild As BasicGuildInformations
 
+    Public Overrides Sub Deserialize(ByVal _param1 As BigEndianReader)
+        MyBase.Deserialize(_param1)
+        Me.deserializeAs_TaxCollectorGuildInformations(_param1)
+    End Sub
+
+    Public Overridable Sub deserializeAs_TaxCollectorGuildInformations(ByVal _param1 As BigEndianReader)
+        Me.guild = New BasicGuildInformations
+        Me.guild.Deserialize(_param1)
+    End Sub
+
 End Class
