@@ -226,7 +226,7 @@ Public Class ObjectsAddedMessage
     Public Sub Serialize(ByVal writer As FastReader)
         ' The element count goes out as a two-byte short ahead of the items and is read back
         ' as an unsigned short, so a receiver takes 0 to 65535 items.
-        writer.WriteShort(CShort(objectt.Count))
+        writer.WriteShort(IL2Utils.ToShort(objectt.Count))
         Dim i As UInteger = 0
         Do While i < objectt.Count
             objectt(CInt(i)).Serialize(writer)
@@ -257,7 +257,7 @@ Public Class ObjectsDeletedMessage
     Public objectUID As List(Of UInteger)
 
     Public Sub Serialize(re As FastReader)
-        WriteShort(re, CType(objectUID.Count, Short))
+        WriteShort(re, IL2Utils.ToShort(objectUID.Count))
         Dim i As UInteger = 0
         While (i < objectUID.Count)
             WriteUnsignedInt(re, objectUID(CType(i, Integer)))
@@ -290,7 +290,7 @@ Public Class ObjectsQuantityMessage
     Public objecttsUIDAndQty As List(Of ObjectItemQuantity)
 
     Public Sub Serialize(re As FastReader)
-        WriteShort(re, CType(objecttsUIDAndQty.Count, Short))
+        WriteShort(re, IL2Utils.ToShort(objecttsUIDAndQty.Count))
         Dim i As UInteger = 0
         While (i < objecttsUIDAndQty.Count)
             objecttsUIDAndQty(CType(i, Integer)).Serialize(re)
@@ -330,7 +330,7 @@ Public Class ObtainedItemMessage
 
     Public Overridable Sub Serialize(re As FastReader)
         ' genericId goes out as two bytes ahead of the four-byte baseQuantity.
-        WriteShort(re, CType(genericId, Short))
+        WriteShort(re, IL2Utils.ToShort(genericId))
         WriteUnsignedInt(re, baseQuantity)
     End Sub
 
@@ -427,7 +427,7 @@ Public Class OrnamentGainedMessage
 
     Public Sub Serialize(re As FastReader)
         ' ornamentId goes out as two bytes and is read back as an unsigned short.
-        WriteShort(re, CType(ornamentId, Short))
+        WriteShort(re, IL2Utils.ToShort(ornamentId))
     End Sub
 
     Public Sub Deserialize(re As FastReader)
@@ -449,7 +449,7 @@ Public Class OrnamentSelectErrorMessage
 
     Public Sub Serialize(re As FastReader)
         ' reason is two bytes on the wire and is read back as an unsigned short.
-        WriteShort(re, CType(reason, Short))
+        WriteShort(re, IL2Utils.ToShort(reason))
     End Sub
 
     Public Sub Deserialize(re As FastReader)
@@ -467,7 +467,7 @@ Public Class OrnamentSelectRequestMessage
     Private _isInitialized As Boolean
     Public ornamentId As UInteger
     Public Sub Serialize(re As FastReader)
-        WriteShort(re, CType(ornamentId, Short))
+        WriteShort(re, IL2Utils.ToShort(ornamentId))
     End Sub
     Public Sub Deserialize(re As FastReader)
         ornamentId = ReadUnsignedShort(re)
@@ -487,7 +487,7 @@ Public Class OrnamentSelectedMessage
 
     Public Sub Serialize(re As FastReader)
         ' ornamentId is two bytes on the wire and is read back as an unsigned short.
-        WriteShort(re, CType(ornamentId, Short))
+        WriteShort(re, IL2Utils.ToShort(ornamentId))
     End Sub
 
     Public Sub Deserialize(re As FastReader)
