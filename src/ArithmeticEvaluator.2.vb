@@ -142,9 +142,8 @@ Partial Public Class ArithmeticEvaluator
         End Sub
 
         Public Overrides Function ToObjectTarget() As ConvertibleBase
-            ' Values above 2147483647 do not fit Int32, so CInt overflows under default checking;
-            ' 4294967295 throws instead of becoming -1.
-            Return New Int32Value(ToInt3211())
+            ' The bits are taken as an Int32, so 4294967295 becomes -1 instead of overflowing.
+            Return New Int32Value(BitConverter.ToInt32(BitConverter.GetBytes(_uintValue), 0))
         End Function
 
         Public Overrides Function ToSByte() As SByte
@@ -194,8 +193,8 @@ Partial Public Class ArithmeticEvaluator
         End Sub
 
         Public Overrides Function ToObjectTarget() As ConvertibleBase
-            ' Values above 9223372036854775807 make CLng overflow in the same way.
-            Return New Int64Value(ToInt645())
+            ' Values above 9223372036854775807 become negative in the same way.
+            Return New Int64Value(BitConverter.ToInt64(BitConverter.GetBytes(_ulongValue), 0))
         End Function
 
         Public Overrides Function ToSByte() As SByte
@@ -382,6 +381,7 @@ Partial Public Class ArithmeticEvaluator
         ''' the numeric holder.
         ''' </summary>
         Public Overrides Function ToPointer2() As IntPtr
+            If _referenceValue Is Nothing Then Return IntPtr.Zero
             Return New IntPtr(Reflection.Pointer.Unbox(_referenceValue))
         End Function
 

@@ -15,19 +15,19 @@ Partial Public Class ArithmeticEvaluator
 
                     Dim r As UInteger
                     If Not checkOverflow Then
-                        r = a1 - a2
+                        r = BitConverter.ToUInt32(BitConverter.GetBytes(CLng(a1) - a2), 0)
                     Else
                         r = a1 - a2
                     End If
 
-                    Return New Int32Value(CInt(r))
+                    Return New Int32Value(BitConverter.ToInt32(BitConverter.GetBytes(r), 0))
                 Else
                     Dim a1 = left.ToInt322()
                     Dim a2 = right.ToInt322()
 
                     Dim r As Integer
                     If Not checkOverflow Then
-                        r = a1 - a2
+                        r = BitConverter.ToInt32(BitConverter.GetBytes(CLng(a1) - a2), 0)
                     Else
                         r = a1 - a2
                     End If
@@ -96,19 +96,19 @@ Partial Public Class ArithmeticEvaluator
 
                     Dim r As ULong
                     If Not checkOverflow Then
-                        r = a1 - a2
+                        r = CULng((New Numerics.BigInteger(a1) - a2) And ULong.MaxValue)
                     Else
                         r = a1 - a2
                     End If
 
-                    Return New Int64Value(CLng(r))
+                    Return New Int64Value(BitConverter.ToInt64(BitConverter.GetBytes(r), 0))
                 Else
                     Dim a1 = left.ToInt642()
                     Dim a2 = right.ToInt642()
 
                     Dim r As Long
                     If Not checkOverflow Then
-                        r = a1 - a2
+                        r = BitConverter.ToInt64(BitConverter.GetBytes(CULng((New Numerics.BigInteger(a1) - a2) And ULong.MaxValue)), 0)
                     Else
                         r = a1 - a2
                     End If
@@ -126,19 +126,19 @@ Partial Public Class ArithmeticEvaluator
 
                     Dim r As UInteger
                     If Not checkOverflow Then
-                        r = a1 - a2
+                        r = BitConverter.ToUInt32(BitConverter.GetBytes(CLng(a1) - a2), 0)
                     Else
                         r = a1 - a2
                     End If
 
-                    difference = CInt(r)
+                    difference = BitConverter.ToInt32(BitConverter.GetBytes(r), 0)
                 Else
                     Dim a1 = left.ToInt322()
                     Dim a2 = right.ToInt322()
 
                     Dim r As Integer
                     If Not checkOverflow Then
-                        r = a1 - a2
+                        r = BitConverter.ToInt32(BitConverter.GetBytes(CLng(a1) - a2), 0)
                     Else
                         r = a1 - a2
                     End If
@@ -172,19 +172,19 @@ Partial Public Class ArithmeticEvaluator
 
                     Dim r As ULong
                     If Not checkOverflow Then
-                        r = a1 - a2
+                        r = CULng((New Numerics.BigInteger(a1) - a2) And ULong.MaxValue)
                     Else
                         r = a1 - a2
                     End If
 
-                    difference = CLng(r)
+                    difference = BitConverter.ToInt64(BitConverter.GetBytes(r), 0)
                 Else
                     Dim a1 = left.ToInt642()
                     Dim a2 = right.ToInt642()
 
                     Dim r As Long
                     If Not checkOverflow Then
-                        r = a1 - a2
+                        r = BitConverter.ToInt64(BitConverter.GetBytes(CULng((New Numerics.BigInteger(a1) - a2) And ULong.MaxValue)), 0)
                     Else
                         r = a1 - a2
                     End If
@@ -228,19 +228,19 @@ Partial Public Class ArithmeticEvaluator
 
                     Dim r As UInteger
                     If Not checkOverflow Then
-                        r = a1 * a2
+                        r = BitConverter.ToUInt32(BitConverter.GetBytes(CULng(a1) * a2), 0)
                     Else
                         r = a1 * a2
                     End If
 
-                    Return New Int32Value(CInt(r))
+                    Return New Int32Value(BitConverter.ToInt32(BitConverter.GetBytes(r), 0))
                 Else
                     Dim a1 = left.ToInt322()
                     Dim a2 = right.ToInt322()
 
                     Dim r As Integer
                     If Not checkOverflow Then
-                        r = a1 * a2
+                        r = BitConverter.ToInt32(BitConverter.GetBytes(CLng(a1) * a2), 0)
                     Else
                         r = a1 * a2
                     End If
@@ -272,11 +272,7 @@ Partial Public Class ArithmeticEvaluator
                     r = a1 * a2
                 End If
 
-                ' The product is rounded to single precision before widening, and widening does
-                ' not restore the lost digits. Single operands here yield a DoubleValue, while
-                ' subtract and divide yield a SingleValue.
-                Dim widened As Double = r
-                Return New DoubleValue(widened)
+                Return New SingleValue(r)
 
             Case TypeCode.Double
                 Dim leftOperand As Operand
@@ -311,19 +307,19 @@ Partial Public Class ArithmeticEvaluator
 
                     Dim r As ULong
                     If Not checkOverflow Then
-                        r = a1 * a2
+                        r = CULng((New Numerics.BigInteger(a1) * a2) And ULong.MaxValue)
                     Else
                         r = a1 * a2
                     End If
 
-                    Return New Int64Value(CLng(r))
+                    Return New Int64Value(BitConverter.ToInt64(BitConverter.GetBytes(r), 0))
                 Else
                     Dim a1 = left.ToInt642()
                     Dim a2 = right.ToInt642()
 
                     Dim r As Long
                     If Not checkOverflow Then
-                        r = a1 * a2
+                        r = BitConverter.ToInt64(BitConverter.GetBytes(CULng((New Numerics.BigInteger(a1) * a2) And ULong.MaxValue)), 0)
                     Else
                         r = a1 * a2
                     End If
@@ -354,7 +350,7 @@ Partial Public Class ArithmeticEvaluator
                     ' zero divisor.
                     r = a1 \ a2
 
-                    Return New Int32Value(CInt(r))
+                    Return New Int32Value(BitConverter.ToInt32(BitConverter.GetBytes(r), 0))
                 Else
                     Dim a1 = left.ToInt322()
                     Dim a2 = right.ToInt322()
@@ -421,7 +417,7 @@ Partial Public Class ArithmeticEvaluator
                     Dim r As ULong
                     r = a1 \ a2
 
-                    Return New Int64Value(CLng(r))
+                    Return New Int64Value(BitConverter.ToInt64(BitConverter.GetBytes(r), 0))
                 Else
                     Dim a1 = left.ToInt642()
                     Dim a2 = right.ToInt642()
@@ -455,7 +451,7 @@ Partial Public Class ArithmeticEvaluator
                     ' A zero divisor throws DivideByZeroException.
                     r = a1 Mod a2
 
-                    Return New Int32Value(CInt(r))
+                    Return New Int32Value(BitConverter.ToInt32(BitConverter.GetBytes(r), 0))
                 Else
                     Dim a1 = left.ToInt322()
                     Dim a2 = right.ToInt322()
@@ -475,7 +471,7 @@ Partial Public Class ArithmeticEvaluator
                     Dim r As ULong
                     r = a1 Mod a2
 
-                    Return New Int64Value(CLng(r))
+                    Return New Int64Value(BitConverter.ToInt64(BitConverter.GetBytes(r), 0))
                 Else
                     Dim a1 = left.ToInt642()
                     Dim a2 = right.ToInt642()

@@ -23,18 +23,17 @@ Partial Public Class ArithmeticEvaluator
                         ' throws OverflowException instead of wrapping to 4294967295.
                         difference = leftUInt - rightUInt
                     Else
-                        difference = leftUInt - rightUInt
+                        difference = BitConverter.ToUInt32(BitConverter.GetBytes(CLng(leftUInt) - rightUInt), 0)
                     End If
-                    ' Converting a difference above Integer.MaxValue back to Integer also throws
-                    ' when overflow checks are on.
-                    intResult = CInt(difference)
+                    ' The difference's bits are taken as an Integer, so 4294967295 becomes -1.
+                    intResult = BitConverter.ToInt32(BitConverter.GetBytes(difference), 0)
                 Else
                     Dim leftInt As Integer = left.ToInt32()
                     Dim rightInt As Integer = right.ToInt32()
                     If checkOverflow Then
                         intResult = leftInt - rightInt
                     Else
-                        intResult = leftInt - rightInt
+                        intResult = BitConverter.ToInt32(BitConverter.GetBytes(CLng(leftInt) - rightInt), 0)
                     End If
                 End If
                 Return New Int32Value(intResult)
@@ -50,16 +49,16 @@ Partial Public Class ArithmeticEvaluator
                     If checkOverflow Then
                         difference = leftUInt - rightUInt
                     Else
-                        difference = leftUInt - rightUInt
+                        difference = BitConverter.ToUInt32(BitConverter.GetBytes(CLng(leftUInt) - rightUInt), 0)
                     End If
-                    offset32 = CInt(difference)
+                    offset32 = BitConverter.ToInt32(BitConverter.GetBytes(difference), 0)
                 Else
                     Dim leftInt As Integer = left.ToInt32()
                     Dim rightInt As Integer = right.ToInt32()
                     If checkOverflow Then
                         offset32 = leftInt - rightInt
                     Else
-                        offset32 = leftInt - rightInt
+                        offset32 = BitConverter.ToInt32(BitConverter.GetBytes(CLng(leftInt) - rightInt), 0)
                     End If
                 End If
                 Dim pointerOperand32 As PointerValue
@@ -86,16 +85,16 @@ Partial Public Class ArithmeticEvaluator
                     If checkOverflow Then
                         difference = leftULong - rightULong
                     Else
-                        difference = leftULong - rightULong
+                        difference = CULng((New Numerics.BigInteger(leftULong) - rightULong) And ULong.MaxValue)
                     End If
-                    longResult = CLng(difference)
+                    longResult = BitConverter.ToInt64(BitConverter.GetBytes(difference), 0)
                 Else
                     Dim leftLong As Long = left.ToInt64()
                     Dim rightLong As Long = right.ToInt64()
                     If checkOverflow Then
                         longResult = leftLong - rightLong
                     Else
-                        longResult = leftLong - rightLong
+                        longResult = BitConverter.ToInt64(BitConverter.GetBytes(CULng((New Numerics.BigInteger(leftLong) - rightLong) And ULong.MaxValue)), 0)
                     End If
                 End If
                 Return New Int64Value(longResult)
@@ -109,16 +108,16 @@ Partial Public Class ArithmeticEvaluator
                     If checkOverflow Then
                         difference = leftULong - rightULong
                     Else
-                        difference = leftULong - rightULong
+                        difference = CULng((New Numerics.BigInteger(leftULong) - rightULong) And ULong.MaxValue)
                     End If
-                    offset64 = CLng(difference)
+                    offset64 = BitConverter.ToInt64(BitConverter.GetBytes(difference), 0)
                 Else
                     Dim leftLong As Long = left.ToInt64()
                     Dim rightLong As Long = right.ToInt64()
                     If checkOverflow Then
                         offset64 = leftLong - rightLong
                     Else
-                        offset64 = leftLong - rightLong
+                        offset64 = BitConverter.ToInt64(BitConverter.GetBytes(CULng((New Numerics.BigInteger(leftLong) - rightLong) And ULong.MaxValue)), 0)
                     End If
                 End If
                 Dim pointerOperand64 As PointerValue
@@ -202,16 +201,16 @@ Partial Public Class ArithmeticEvaluator
                     If checkOverflow Then
                         product = leftUInt * rightUInt
                     Else
-                        product = leftUInt * rightUInt
+                        product = BitConverter.ToUInt32(BitConverter.GetBytes(CULng(leftUInt) * rightUInt), 0)
                     End If
-                    intResult = CInt(product)
+                    intResult = BitConverter.ToInt32(BitConverter.GetBytes(product), 0)
                 Else
                     Dim leftInt As Integer = left.ToInt32()
                     Dim rightInt As Integer = right.ToInt32()
                     If checkOverflow Then
                         intResult = leftInt * rightInt
                     Else
-                        intResult = leftInt * rightInt
+                        intResult = BitConverter.ToInt32(BitConverter.GetBytes(CLng(leftInt) * rightInt), 0)
                     End If
                 End If
                 Return New Int32Value(intResult)
@@ -225,16 +224,16 @@ Partial Public Class ArithmeticEvaluator
                     If checkOverflow Then
                         product = leftULong * rightULong
                     Else
-                        product = leftULong * rightULong
+                        product = CULng((New Numerics.BigInteger(leftULong) * rightULong) And ULong.MaxValue)
                     End If
-                    longResult = CLng(product)
+                    longResult = BitConverter.ToInt64(BitConverter.GetBytes(product), 0)
                 Else
                     Dim leftLong As Long = left.ToInt64()
                     Dim rightLong As Long = right.ToInt64()
                     If checkOverflow Then
                         longResult = leftLong * rightLong
                     Else
-                        longResult = leftLong * rightLong
+                        longResult = BitConverter.ToInt64(BitConverter.GetBytes(CULng((New Numerics.BigInteger(leftLong) * rightLong) And ULong.MaxValue)), 0)
                     End If
                 End If
                 Return New Int64Value(longResult)
@@ -260,7 +259,7 @@ Partial Public Class ArithmeticEvaluator
                 Else
                     singleResult = leftSingle * rightSingle
                 End If
-                Return New DoubleValue(CDbl(singleResult))
+                Return New SingleValue(singleResult)
 
             Case TypeCode.Double
                 Dim leftOperand As DecodeItem
@@ -301,7 +300,7 @@ Partial Public Class ArithmeticEvaluator
                     Dim leftUInt As UInteger = left.ToUInt32()
                     Dim rightUInt As UInteger = right.ToUInt32()
                     ' A zero divisor throws DivideByZeroException here and in the signed branch.
-                    intResult = CInt(leftUInt \ rightUInt)
+                    intResult = BitConverter.ToInt32(BitConverter.GetBytes(leftUInt \ rightUInt), 0)
                 Else
                     Dim leftInt As Integer = left.ToInt32()
                     Dim rightInt As Integer = right.ToInt32()
@@ -316,7 +315,7 @@ Partial Public Class ArithmeticEvaluator
                 If unsigned Then
                     Dim leftULong As ULong = left.ToUInt64()
                     Dim rightULong As ULong = right.ToUInt64()
-                    longResult = CLng(leftULong \ rightULong)
+                    longResult = BitConverter.ToInt64(BitConverter.GetBytes(leftULong \ rightULong), 0)
                 Else
                     Dim leftLong As Long = left.ToInt64()
                     Dim rightLong As Long = right.ToInt64()
@@ -378,7 +377,7 @@ Partial Public Class ArithmeticEvaluator
                     Dim rightUInt As UInteger = right.ToUInt32()
                     ' A zero divisor throws DivideByZeroException in every branch of this
                     ' function.
-                    Return New Int32Value(CInt(leftUInt Mod rightUInt))
+                    Return New Int32Value(BitConverter.ToInt32(BitConverter.GetBytes(leftUInt Mod rightUInt), 0))
                 End If
                 Dim leftInt As Integer = left.ToInt32()
                 Dim rightInt As Integer = right.ToInt32()
@@ -389,7 +388,7 @@ Partial Public Class ArithmeticEvaluator
                 If unsigned Then
                     Dim leftULong As ULong = left.ToUInt64()
                     Dim rightULong As ULong = right.ToUInt64()
-                    Return New Int64Value(CLng(leftULong Mod rightULong))
+                    Return New Int64Value(BitConverter.ToInt64(BitConverter.GetBytes(leftULong Mod rightULong), 0))
                 End If
                 Dim leftLong As Long = left.ToInt64()
                 Dim rightLong As Long = right.ToInt64()
