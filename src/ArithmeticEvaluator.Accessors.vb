@@ -7,7 +7,7 @@ Partial Public Class ArithmeticEvaluator
 
         Private _charValue As Char
 
-        Public Overrides Function ToInt328() As Integer
+        Public Overrides Function ToInt32() As Integer
             ' AscW gives the UTF-16 code unit, 0 to 65535, so both conversions always fit.
             Return AscW(_charValue)
         End Function
@@ -41,7 +41,7 @@ Partial Public Class ArithmeticEvaluator
 
         Public Overrides Function ToObjectTarget() As ConvertibleBase
             ' A byte always fits, so widening to Int32Value cannot fail.
-            Return New Int32Value(ToInt329())
+            Return New Int32Value(ToInt32())
         End Function
 
         Public Overrides Function ToSByte() As SByte
@@ -61,7 +61,7 @@ Partial Public Class ArithmeticEvaluator
             Return _byteValue
         End Function
 
-        Public Overrides Function ToInt329() As Integer
+        Public Overrides Function ToInt32() As Integer
             Return _byteValue
         End Function
 
@@ -93,7 +93,7 @@ Partial Public Class ArithmeticEvaluator
         End Sub
 
         Public Overrides Function ToObjectTarget() As ConvertibleBase
-            Return New Int32Value(ToInt3210())
+            Return New Int32Value(ToInt32())
         End Function
 
         Public Overrides Function ToSByte() As SByte
@@ -114,7 +114,7 @@ Partial Public Class ArithmeticEvaluator
             Return CUShort(_sbyteValue)
         End Function
 
-        Public Overrides Function ToInt3210() As Integer
+        Public Overrides Function ToInt32() As Integer
             Return _sbyteValue
         End Function
 
@@ -165,7 +165,7 @@ Partial Public Class ArithmeticEvaluator
             Return CUShort(_uintValue)
         End Function
 
-        Public Overrides Function ToInt3211() As Integer
+        Public Overrides Function ToInt32() As Integer
             Return CInt(_uintValue)
         End Function
 
@@ -213,7 +213,7 @@ Partial Public Class ArithmeticEvaluator
             Return CUShort(_ulongValue)
         End Function
 
-        Public Overrides Function ToInt3212() As Integer
+        Public Overrides Function ToInt32() As Integer
             Return CInt(_ulongValue)
         End Function
 
@@ -221,7 +221,7 @@ Partial Public Class ArithmeticEvaluator
             Return CUInt(_ulongValue)
         End Function
 
-        Public Overrides Function ToInt645() As Long
+        Public Overrides Function ToInt64() As Long
             Return CLng(_ulongValue)
         End Function
 
@@ -336,11 +336,11 @@ Partial Public Class ArithmeticEvaluator
             Return _innerAccessor.ToInt16()
         End Function
 
-        Public Overrides Function ToInt3213() As Integer
+        Public Overrides Function ToInt32() As Integer
             Return _innerAccessor.ToInt32()
         End Function
 
-        Public Overrides Function ToInt646() As Long
+        Public Overrides Function ToInt64() As Long
             Return _innerAccessor.ToInt64()
         End Function
 
@@ -380,7 +380,7 @@ Partial Public Class ArithmeticEvaluator
         ''' Unlike the other conversions, this reads the stored boxed pointer directly rather than
         ''' the numeric holder.
         ''' </summary>
-        Public Overrides Function ToPointer2() As IntPtr
+        Public Overrides Function ToPointer() As IntPtr
             If _referenceValue Is Nothing Then Return IntPtr.Zero
             Return New IntPtr(Reflection.Pointer.Unbox(_referenceValue))
         End Function

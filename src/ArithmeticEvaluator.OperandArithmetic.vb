@@ -22,8 +22,8 @@ Partial Public Class ArithmeticEvaluator
 
                     Return New Int32Value(BitConverter.ToInt32(BitConverter.GetBytes(r), 0))
                 Else
-                    Dim a1 = left.ToInt322()
-                    Dim a2 = right.ToInt322()
+                    Dim a1 = left.ToInt32()
+                    Dim a2 = right.ToInt32()
 
                     Dim r As Integer
                     If Not checkOverflow Then
@@ -103,8 +103,8 @@ Partial Public Class ArithmeticEvaluator
 
                     Return New Int64Value(BitConverter.ToInt64(BitConverter.GetBytes(r), 0))
                 Else
-                    Dim a1 = left.ToInt642()
-                    Dim a2 = right.ToInt642()
+                    Dim a1 = left.ToInt64()
+                    Dim a2 = right.ToInt64()
 
                     Dim r As Long
                     If Not checkOverflow Then
@@ -133,8 +133,8 @@ Partial Public Class ArithmeticEvaluator
 
                     difference = BitConverter.ToInt32(BitConverter.GetBytes(r), 0)
                 Else
-                    Dim a1 = left.ToInt322()
-                    Dim a2 = right.ToInt322()
+                    Dim a1 = left.ToInt32()
+                    Dim a2 = right.ToInt32()
 
                     Dim r As Integer
                     If Not checkOverflow Then
@@ -179,8 +179,8 @@ Partial Public Class ArithmeticEvaluator
 
                     difference = BitConverter.ToInt64(BitConverter.GetBytes(r), 0)
                 Else
-                    Dim a1 = left.ToInt642()
-                    Dim a2 = right.ToInt642()
+                    Dim a1 = left.ToInt64()
+                    Dim a2 = right.ToInt64()
 
                     Dim r As Long
                     If Not checkOverflow Then
@@ -235,8 +235,8 @@ Partial Public Class ArithmeticEvaluator
 
                     Return New Int32Value(BitConverter.ToInt32(BitConverter.GetBytes(r), 0))
                 Else
-                    Dim a1 = left.ToInt322()
-                    Dim a2 = right.ToInt322()
+                    Dim a1 = left.ToInt32()
+                    Dim a2 = right.ToInt32()
 
                     Dim r As Integer
                     If Not checkOverflow Then
@@ -314,8 +314,8 @@ Partial Public Class ArithmeticEvaluator
 
                     Return New Int64Value(BitConverter.ToInt64(BitConverter.GetBytes(r), 0))
                 Else
-                    Dim a1 = left.ToInt642()
-                    Dim a2 = right.ToInt642()
+                    Dim a1 = left.ToInt64()
+                    Dim a2 = right.ToInt64()
 
                     Dim r As Long
                     If Not checkOverflow Then
@@ -352,8 +352,8 @@ Partial Public Class ArithmeticEvaluator
 
                     Return New Int32Value(BitConverter.ToInt32(BitConverter.GetBytes(r), 0))
                 Else
-                    Dim a1 = left.ToInt322()
-                    Dim a2 = right.ToInt322()
+                    Dim a1 = left.ToInt32()
+                    Dim a2 = right.ToInt32()
 
                     Dim r As Integer
                     ' Truncation example: -7 \ 2 = -3. Int32.MinValue \ -1 cannot be represented
@@ -419,8 +419,8 @@ Partial Public Class ArithmeticEvaluator
 
                     Return New Int64Value(BitConverter.ToInt64(BitConverter.GetBytes(r), 0))
                 Else
-                    Dim a1 = left.ToInt642()
-                    Dim a2 = right.ToInt642()
+                    Dim a1 = left.ToInt64()
+                    Dim a2 = right.ToInt64()
 
                     Dim r As Long
                     ' Int64.MinValue \ -1 throws just as the 32-bit case does.
@@ -453,8 +453,8 @@ Partial Public Class ArithmeticEvaluator
 
                     Return New Int32Value(BitConverter.ToInt32(BitConverter.GetBytes(r), 0))
                 Else
-                    Dim a1 = left.ToInt322()
-                    Dim a2 = right.ToInt322()
+                    Dim a1 = left.ToInt32()
+                    Dim a2 = right.ToInt32()
 
                     Dim r As Integer
                     ' The result takes the sign of the dividend: -7 Mod 3 = -1 and 7 Mod -3 = 1.
@@ -473,8 +473,8 @@ Partial Public Class ArithmeticEvaluator
 
                     Return New Int64Value(BitConverter.ToInt64(BitConverter.GetBytes(r), 0))
                 Else
-                    Dim a1 = left.ToInt642()
-                    Dim a2 = right.ToInt642()
+                    Dim a1 = left.ToInt64()
+                    Dim a2 = right.ToInt64()
 
                     Dim r As Long
                     r = a1 Mod a2
