@@ -1,7 +1,7 @@
 ''' <summary>
-''' List form of ExchangeShopStockMovementUpdateedMessage. It stays Nothing until assigned.
+''' List form of ExchangeShopStockMovementUpdatedMessage. It stays Nothing until assigned.
 ''' </summary>
-Public Class ExchangeShopStockMultiMovementUpdateedMessage
+Public Class ExchangeShopStockMultiMovementUpdatedMessage
     Inherits NetworkMessage
 
 #Region " Fields "

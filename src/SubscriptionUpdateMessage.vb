@@ -1,10 +1,10 @@
-Public Class StorageKamasUpdateeMessage
+Public Class SubscriptionUpdateMessage
     Inherits NetworkMessage
     Public Property ProtocolID As Integer
     Private _isInitialized As Boolean = False
 
     ''' <summary>
-    ''' kamasTotal is a signed Integer, so it holds at most 2,147,483,647.
+    ''' timestamp is a Double, so convert it before treating it as a date.
     ''' </summary>
-    Public kamasTotal As Integer
+    Public timestamp As Double
 End Class

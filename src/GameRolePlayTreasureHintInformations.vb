@@ -1,4 +1,4 @@
-Public Class GameRolePlayTreasureHintegerInformations
+Public Class GameRolePlayTreasureHintInformations
         Inherits GameRolePlayActorInformations
 
         Public Shadows Property ProtocolID As Integer

@@ -1,8 +1,8 @@
-Public Class GameRolePlayArenaUpdateePlayerInfosWithTeamMessage
-        Inherits GameRolePlayArenaUpdateePlayerInfosMessage
+Public Class GameRolePlayArenaUpdatePlayerInfosWithTeamMessage
+        Inherits GameRolePlayArenaUpdatePlayerInfosMessage
 
         ''' <summary>
-        ''' Shadows: through a GameRolePlayArenaUpdateePlayerInfosMessage reference, the base
+        ''' Shadows: through a GameRolePlayArenaUpdatePlayerInfosMessage reference, the base
         ''' ProtocolID is read instead.
         ''' </summary>
         Public Shadows Property ProtocolID As Integer

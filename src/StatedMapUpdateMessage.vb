@@ -1,4 +1,4 @@
-Public Class StatedMapUpdateeMessage
+Public Class StatedMapUpdateMessage
     Inherits NetworkMessage
     Public Property ProtocolID As Integer
     Private _isInitialized As Boolean = False

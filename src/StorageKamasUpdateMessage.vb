@@ -1,10 +1,10 @@
-Public Class SubscriptionUpdateeMessage
+Public Class StorageKamasUpdateMessage
     Inherits NetworkMessage
     Public Property ProtocolID As Integer
     Private _isInitialized As Boolean = False
 
     ''' <summary>
-    ''' timestamp is a Double, so convert it before treating it as a date.
+    ''' kamasTotal is a signed Integer, so it holds at most 2,147,483,647.
     ''' </summary>
-    Public timestamp As Double
+    Public kamasTotal As Integer
 End Class

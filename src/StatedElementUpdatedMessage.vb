@@ -1,4 +1,4 @@
-Public Class StatedElementUpdateedMessage
+Public Class StatedElementUpdatedMessage
     Inherits NetworkMessage
     Public Property ProtocolID As Integer
     Private _isInitialized As Boolean = False

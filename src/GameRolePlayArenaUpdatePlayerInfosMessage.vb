@@ -1,4 +1,4 @@
-Public Class GameRolePlayArenaUpdateePlayerInfosMessage
+Public Class GameRolePlayArenaUpdatePlayerInfosMessage
         Inherits NetworkMessage
 
         Public Property ProtocolID As Integer

@@ -1,4 +1,4 @@
-Public Class ChallengeTargetUpdateeMessage
+Public Class ChallengeTargetUpdateMessage
     Inherits NetworkMessage
 
     Public Property ProtocolID As Integer

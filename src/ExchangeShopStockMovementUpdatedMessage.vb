@@ -1,7 +1,7 @@
 ''' <summary>
 ''' objecttInfo is a single ObjectItemToSell and is Nothing until assigned.
 ''' </summary>
-Public Class ExchangeShopStockMovementUpdateedMessage
+Public Class ExchangeShopStockMovementUpdatedMessage
     Inherits NetworkMessage
 
 #Region " Fields "
