@@ -3,7 +3,7 @@ Public Class AccessoryPreviewErrorMessage
 
     Public Property ProtocolID As Integer
     Private _isInitialized As Boolean
-    Public errorr As UInteger
+    Public [error] As UInteger
 
     Sub New()
     End Sub
@@ -17,7 +17,7 @@ Public Class AccessoryPreviewErrorMessage
 
     Public Overridable Sub deserializeAs_AccessoryPreviewErrorMessage(ByVal _param1 As BigEndianReader)
         ' The code arrives as a variable-length unsigned short and is widened into the UInteger.
-        Me.errorr = _param1.ReadVarUhShort
+        Me.error = _param1.ReadVarUhShort
     End Sub
 
 End Class

@@ -4,7 +4,7 @@ Public Class Botfunctions
     Public state As Boolean
     Public username As String
     Public avatar As String
-    Public tokenss As Integer
+    Public tokens As Integer
     ''' <summary>
     ''' Nothing here keeps identifiers and expirations the same length or pairs their entries.
     ''' </summary>

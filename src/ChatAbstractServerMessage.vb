@@ -10,5 +10,5 @@ Public Class ChatAbstractServerMessage
     ''' Same UInt32 timestamp and channel types as ChatMessageReportMessage.
     ''' </summary>
     Public timestamp As UInt32
-    Public fingerprinteger As String
+    Public fingerprint As String
 End Class

@@ -5,8 +5,8 @@ Public Class ChatClientMultiWithObjectMessage
 
     Private _isInitialized As Boolean
     ''' <summary>
-    ''' objectts starts as Nothing, so assign a list before adding items.
+    ''' objects starts as Nothing, so assign a list before adding items.
     ''' </summary>
-    Public objectts As List(Of ObjectItem)
+    Public objects As List(Of ObjectItem)
 
 End Class

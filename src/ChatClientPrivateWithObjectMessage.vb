@@ -7,5 +7,5 @@ Public Class ChatClientPrivateWithObjectMessage
     Public Property ProtocolID As Integer
 
     Private _isInitialized As Boolean
-    Public objectts As List(Of ObjectItem)
+    Public objects As List(Of ObjectItem)
 End Class

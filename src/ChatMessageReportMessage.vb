@@ -9,8 +9,8 @@ Public Class ChatMessageReportMessage
     Public timestamp As UInt32
     Public channel As UInt32
     ''' <summary>
-    ''' fingerprinteger matches the ChatAbstractServerMessage field of the same name and type.
+    ''' fingerprint matches the ChatAbstractServerMessage field of the same name and type.
     ''' </summary>
-    Public fingerprinteger As String
+    Public fingerprint As String
     Public reason As UInt32
 End Class

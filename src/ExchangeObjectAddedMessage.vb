@@ -1,5 +1,5 @@
 ''' <summary>
-''' remote is inherited from ExchangeObjectMessage. objectt holds a single ObjectItem, Nothing until
+''' remote is inherited from ExchangeObjectMessage. object holds a single ObjectItem, Nothing until
 ''' assigned.
 ''' </summary>
 Public Class ExchangeObjectAddedMessage
@@ -18,7 +18,7 @@ Public Class ExchangeObjectAddedMessage
     ''' <summary>
     ''' Gets or sets the protocol message fields.
     ''' </summary>
-    Public objectt As ObjectItem
+    Public [object] As ObjectItem
 
 #End Region
 

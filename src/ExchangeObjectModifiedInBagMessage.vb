@@ -1,5 +1,5 @@
 ''' <summary>
-''' objectt is a single ObjectItem, Nothing until assigned. remote comes from the base.
+''' object is a single ObjectItem, Nothing until assigned. remote comes from the base.
 ''' </summary>
 Public Class ExchangeObjectModifiedInBagMessage
     Inherits ExchangeObjectMessage
@@ -16,7 +16,7 @@ Public Class ExchangeObjectModifiedInBagMessage
     ''' <summary>
     ''' Gets or sets the protocol message fields.
     ''' </summary>
-    Public objectt As ObjectItem
+    Public [object] As ObjectItem
 
 #End Region
 

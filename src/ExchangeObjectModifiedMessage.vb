@@ -1,5 +1,5 @@
 ''' <summary>
-''' objectt is a single ObjectItem, unlike the list in ExchangeObjectsModifiedMessage.
+''' object is a single ObjectItem, unlike the list in ExchangeObjectsModifiedMessage.
 ''' </summary>
 Public Class ExchangeObjectModifiedMessage
     Inherits ExchangeObjectMessage
@@ -17,7 +17,7 @@ Public Class ExchangeObjectModifiedMessage
     ''' <summary>
     ''' Gets or sets the protocol message fields.
     ''' </summary>
-    Public objectt As ObjectItem
+    Public [object] As ObjectItem
 
 #End Region
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' objectt is a single ObjectItem. remote is inherited.
+''' object is a single ObjectItem. remote is inherited.
 ''' </summary>
 Public Class ExchangeObjectPutInBagMessage
     Inherits ExchangeObjectMessage
@@ -16,7 +16,7 @@ Public Class ExchangeObjectPutInBagMessage
     ''' <summary>
     ''' Gets or sets the protocol message fields.
     ''' </summary>
-    Public objectt As ObjectItem
+    Public [object] As ObjectItem
 
 #End Region
 

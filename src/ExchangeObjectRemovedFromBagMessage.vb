@@ -1,5 +1,5 @@
 ''' <summary>
-''' objecttUID is UInteger. Converting a negative Integer into it throws OverflowException under
+''' objectUID is UInteger. Converting a negative Integer into it throws OverflowException under
 ''' default overflow checks.
 ''' </summary>
 Public Class ExchangeObjectRemovedFromBagMessage
@@ -14,7 +14,7 @@ Public Class ExchangeObjectRemovedFromBagMessage
     ''' <summary>
     ''' Gets or sets the protocol message fields.
     ''' </summary>
-    Public objecttUID As UInteger
+    Public objectUID As UInteger
 
 #End Region
 

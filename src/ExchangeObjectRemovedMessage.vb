@@ -14,7 +14,7 @@ Public Class ExchangeObjectRemovedMessage
     ''' <summary>
     ''' Gets or sets the protocol message fields.
     ''' </summary>
-    Public objecttUID As UInteger
+    Public objectUID As UInteger
 
 #End Region
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' objecttUID is UInteger, but quantity is signed Integer.
+''' objectUID is UInteger, but quantity is signed Integer.
 ''' </summary>
 Public Class ExchangeObjectUseInWorkshopMessage
     Inherits NetworkMessage
@@ -13,7 +13,7 @@ Public Class ExchangeObjectUseInWorkshopMessage
     ''' <summary>
     ''' Gets or sets the protocol message fields.
     ''' </summary>
-    Public objecttUID As UInteger
+    Public objectUID As UInteger
     ''' <summary>
     ''' Signed, so zero and negative quantities are not rejected by the type.
     ''' </summary>

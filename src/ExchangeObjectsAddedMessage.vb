@@ -1,5 +1,5 @@
 ''' <summary>
-''' objectt is a List here, unlike the single ObjectItem in ExchangeObjectAddedMessage.
+''' object is a List here, unlike the single ObjectItem in ExchangeObjectAddedMessage.
 ''' </summary>
 Public Class ExchangeObjectsAddedMessage
     Inherits ExchangeObjectMessage
@@ -13,7 +13,7 @@ Public Class ExchangeObjectsAddedMessage
     ''' <summary>
     ''' Gets or sets the protocol message fields.
     ''' </summary>
-    Public objectt As List(Of ObjectItem)
+    Public [object] As List(Of ObjectItem)
 
 #End Region
 

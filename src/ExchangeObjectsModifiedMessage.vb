@@ -1,5 +1,5 @@
 ''' <summary>
-''' objectt is a list of ObjectItem and is Nothing until assigned.
+''' object is a list of ObjectItem and is Nothing until assigned.
 ''' </summary>
 Public Class ExchangeObjectsModifiedMessage
     Inherits ExchangeObjectMessage
@@ -13,7 +13,7 @@ Public Class ExchangeObjectsModifiedMessage
     ''' <summary>
     ''' Gets or sets the protocol message fields.
     ''' </summary>
-    Public objectt As List(Of ObjectItem)
+    Public [object] As List(Of ObjectItem)
 
 #End Region
 

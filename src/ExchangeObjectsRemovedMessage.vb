@@ -1,5 +1,5 @@
 ''' <summary>
-''' objecttUID is a list of UInteger here, not the single value used in
+''' objectUID is a list of UInteger here, not the single value used in
 ''' ExchangeObjectRemovedMessage.
 ''' </summary>
 Public Class ExchangeObjectsRemovedMessage
@@ -14,7 +14,7 @@ Public Class ExchangeObjectsRemovedMessage
     ''' <summary>
     ''' Gets or sets the protocol message fields.
     ''' </summary>
-    Public objecttUID As List(Of UInteger)
+    Public objectUID As List(Of UInteger)
 
 #End Region
 

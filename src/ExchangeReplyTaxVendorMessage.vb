@@ -14,7 +14,7 @@ Public Class ExchangeReplyTaxVendorMessage
     ''' <summary>
     ''' Gets or sets the protocol message fields.
     ''' </summary>
-    Public objecttValue As UInteger
+    Public objectValue As UInteger
     Public totalTaxValue As UInteger
 
 #End Region

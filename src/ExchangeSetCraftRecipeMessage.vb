@@ -1,5 +1,5 @@
 ''' <summary>
-''' objecttGID is UInteger and defaults to 0 until assigned.
+''' objectGID is UInteger and defaults to 0 until assigned.
 ''' </summary>
 Public Class ExchangeSetCraftRecipeMessage
     Inherits NetworkMessage
@@ -13,7 +13,7 @@ Public Class ExchangeSetCraftRecipeMessage
     ''' <summary>
     ''' Gets or sets the protocol message fields.
     ''' </summary>
-    Public objecttGID As UInteger
+    Public objectGID As UInteger
 
 #End Region
 

@@ -13,7 +13,7 @@ Public Class ExchangeShopStockMovementRemovedMessage
     ''' <summary>
     ''' Gets or sets the protocol message fields.
     ''' </summary>
-    Public objecttId As UInteger
+    Public objectId As UInteger
 
 #End Region
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' objecttInfo is a single ObjectItemToSell and is Nothing until assigned.
+''' objectInfo is a single ObjectItemToSell and is Nothing until assigned.
 ''' </summary>
 Public Class ExchangeShopStockMovementUpdatedMessage
     Inherits NetworkMessage
@@ -13,7 +13,7 @@ Public Class ExchangeShopStockMovementUpdatedMessage
     ''' <summary>
     ''' Gets or sets the protocol message fields.
     ''' </summary>
-    Public objecttInfo As ObjectItemToSell
+    Public objectInfo As ObjectItemToSell
 
 #End Region
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' objecttIdList is Nothing until assigned, which differs from an empty list.
+''' objectIdList is Nothing until assigned, which differs from an empty list.
 ''' </summary>
 Public Class ExchangeShopStockMultiMovementRemovedMessage
     Inherits NetworkMessage
@@ -13,7 +13,7 @@ Public Class ExchangeShopStockMultiMovementRemovedMessage
     ''' <summary>
     ''' Gets or sets the protocol message fields.
     ''' </summary>
-    Public objecttIdList As List(Of UInteger)
+    Public objectIdList As List(Of UInteger)
 
 #End Region
 

@@ -13,7 +13,7 @@ Public Class ExchangeShopStockMultiMovementUpdatedMessage
     ''' <summary>
     ''' Gets or sets the protocol message fields.
     ''' </summary>
-    Public objecttInfoList As List(Of ObjectItemToSell)
+    Public objectInfoList As List(Of ObjectItemToSell)
 
 #End Region
 

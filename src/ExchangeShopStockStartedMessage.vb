@@ -1,5 +1,5 @@
 ''' <summary>
-''' objecttsInfos is Nothing until assigned. An empty shop needs an empty list, not Nothing.
+''' objectsInfos is Nothing until assigned. An empty shop needs an empty list, not Nothing.
 ''' </summary>
 Public Class ExchangeShopStockStartedMessage
     Inherits NetworkMessage
@@ -13,7 +13,7 @@ Public Class ExchangeShopStockStartedMessage
     ''' <summary>
     ''' Gets or sets the protocol message fields.
     ''' </summary>
-    Public objecttsInfos As List(Of ObjectItemToSell)
+    Public objectsInfos As List(Of ObjectItemToSell)
 
 #End Region
 

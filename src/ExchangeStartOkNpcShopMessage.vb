@@ -15,7 +15,7 @@ Public Class ExchangeStartOkNpcShopMessage
     ''' </summary>
     Public npcSellerId As Double
     Public tokenId As UInteger
-    Public objecttsInfos As List(Of ObjectItemToSellInNpcShop)
+    Public objectsInfos As List(Of ObjectItemToSellInNpcShop)
 
 #End Region
 

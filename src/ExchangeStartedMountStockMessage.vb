@@ -1,5 +1,5 @@
 ''' <summary>
-''' objecttsInfos is a list of ObjectItem and is Nothing until assigned.
+''' objectsInfos is a list of ObjectItem and is Nothing until assigned.
 ''' </summary>
 Public Class ExchangeStartedMountStockMessage
     Inherits NetworkMessage
@@ -13,7 +13,7 @@ Public Class ExchangeStartedMountStockMessage
     ''' <summary>
     ''' Gets or sets the protocol message fields.
     ''' </summary>
-    Public objecttsInfos As List(Of ObjectItem)
+    Public objectsInfos As List(Of ObjectItem)
 
 #End Region
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' kamas is UInteger, ranging from 0 to 4,294,967,295. objectts is Nothing until assigned.
+''' kamas is UInteger, ranging from 0 to 4,294,967,295. objects is Nothing until assigned.
 ''' </summary>
 Public Class ExchangeStartedTaxCollectorShopMessage
     Inherits NetworkMessage
@@ -13,7 +13,7 @@ Public Class ExchangeStartedTaxCollectorShopMessage
     ''' <summary>
     ''' Gets or sets the protocol message fields.
     ''' </summary>
-    Public objectts As List(Of ObjectItem)
+    Public objects As List(Of ObjectItem)
     Public kamas As UInteger
 
 #End Region

@@ -8,6 +8,6 @@ Public Class GameRolePlayDelayedObjectUseMessage
         Public Shadows Property ProtocolID As Integer
         Private _isInitialized As Boolean
 
-        Public objecttGID As UInteger
+        Public objectGID As UInteger
 
     End Class

@@ -8,8 +8,8 @@ Public Class GameRolePlayMerchantInformations
         Public sellType As UInteger
 
         ''' <summary>
-        ''' optionns may be Nothing or empty; check it before iterating. name is inherited.
+        ''' options may be Nothing or empty; check it before iterating. name is inherited.
         ''' </summary>
-        Public optionns As List(Of HumanOption)
+        Public options As List(Of HumanOption)
 
     End Class

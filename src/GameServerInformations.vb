@@ -24,7 +24,7 @@ Public Class GameServerInformations
         ''' </summary>
         Public charactersSlots As UInteger
 
-        Public datee As Double
+        Public [date] As Double
 
         Public _name As String
 

@@ -9,18 +9,18 @@ Public Class ObjectModifiedMessage
     ''' <summary>
     ''' Item modified
     ''' </summary>
-    Public objectt As ObjectItem
+    Public [object] As ObjectItem
 
     Public Sub Serialize(re As FastReader)
-        ' objectt must be set, either by the caller or by Deserialize, before this is called.
-        objectt.Serialize(re)
+        ' object must be set, either by the caller or by Deserialize, before this is called.
+        [object].Serialize(re)
     End Sub
 
     Public Sub Deserialize(re As FastReader)
         ' A fresh ObjectItem replaces any previous one, so a reused message never mixes old
         ' and new fields.
-        objectt = New ObjectItem()
-        objectt.Deserialize(re)
+        [object] = New ObjectItem()
+        [object].Deserialize(re)
     End Sub
 End Class
 
@@ -221,15 +221,15 @@ Public Class ObjectsAddedMessage
     Public Property ProtocolID As Integer
     Private _isInitialized As Boolean
 
-    Public objectt As List(Of ObjectItem)
+    Public [object] As List(Of ObjectItem)
 
     Public Sub Serialize(ByVal writer As FastReader)
         ' The element count goes out as a two-byte short ahead of the items and is read back
         ' as an unsigned short, so a receiver takes 0 to 65535 items.
-        writer.WriteShort(IL2Utils.ToShort(objectt.Count))
+        writer.WriteShort(IL2Utils.ToShort([object].Count))
         Dim i As UInteger = 0
-        Do While i < objectt.Count
-            objectt(CInt(i)).Serialize(writer)
+        Do While i < [object].Count
+            [object](CInt(i)).Serialize(writer)
             i = i + 1
         Loop
     End Sub
@@ -243,7 +243,7 @@ Public Class ObjectsAddedMessage
             objectItem.Deserialize(reader)
             ' Items are appended to whatever the list already holds, and the list must exist
             ' before Deserialize is called.
-            objectt.Add(objectItem)
+            [object].Add(objectItem)
             i = i + 1
         Loop
     End Sub
@@ -287,13 +287,13 @@ Public Class ObjectsQuantityMessage
     Public Property ProtocolID As Integer
     Private _isInitialized As Boolean
 
-    Public objecttsUIDAndQty As List(Of ObjectItemQuantity)
+    Public objectsUIDAndQty As List(Of ObjectItemQuantity)
 
     Public Sub Serialize(re As FastReader)
-        WriteShort(re, IL2Utils.ToShort(objecttsUIDAndQty.Count))
+        WriteShort(re, IL2Utils.ToShort(objectsUIDAndQty.Count))
         Dim i As UInteger = 0
-        While (i < objecttsUIDAndQty.Count)
-            objecttsUIDAndQty(CType(i, Integer)).Serialize(re)
+        While (i < objectsUIDAndQty.Count)
+            objectsUIDAndQty(CType(i, Integer)).Serialize(re)
             i = (i + 1)
         End While
     End Sub
@@ -301,12 +301,12 @@ Public Class ObjectsQuantityMessage
     Public Sub Deserialize(re As FastReader)
         ' Two-byte unsigned count followed by that many ObjectItemQuantity entries, each
         ' appended to the existing list.
-        Dim objecttsUIDAndQtyLen As UInteger = ReadUnsignedShort(re)
+        Dim objectsUIDAndQtyLen As UInteger = ReadUnsignedShort(re)
         Dim i As UInteger = 0
-        While (i < objecttsUIDAndQtyLen)
-            Dim objecttsUIDAndQtyVal As ObjectItemQuantity = New ObjectItemQuantity
-            objecttsUIDAndQtyVal.Deserialize(re)
-            objecttsUIDAndQty.Add(objecttsUIDAndQtyVal)
+        While (i < objectsUIDAndQtyLen)
+            Dim objectsUIDAndQtyVal As ObjectItemQuantity = New ObjectItemQuantity
+            objectsUIDAndQtyVal.Deserialize(re)
+            objectsUIDAndQty.Add(objectsUIDAndQtyVal)
             i = (i + 1)
         End While
     End Sub

@@ -4,7 +4,7 @@ Public Class StorageObjectUpdateMessage
     Private _isInitialized As Boolean = False
 
     ''' <summary>
-    ''' objectt is Nothing until assigned, so check it before reading its fields.
+    ''' object is Nothing until assigned, so check it before reading its fields.
     ''' </summary>
-    Public objectt As ObjectItem
+    Public [object] As ObjectItem
 End Class

@@ -1,8 +1,8 @@
 Public Class SubEntity
     Inherits NetworkType
     Public Property ProtocolID As Integer
-    Public bindingPointegerCategory As UInteger
-    Public bindingPointegerIndex As UInteger
+    Public bindingPointCategory As UInteger
+    Public bindingPointIndex As UInteger
     ''' <summary>
     ''' subEntityLook is a full EntityLook held inside this entry.
     ''' </summary>
@@ -13,8 +13,8 @@ Public Class SubEntity
     End Sub
 
     Public Overridable Sub deserializeAs_SubEntity(ByVal _param1 As BigEndianReader)
-        Me.bindingPointegerCategory = _param1.ReadByte
-        Me.bindingPointegerIndex = _param1.ReadByte
+        Me.bindingPointCategory = _param1.ReadByte
+        Me.bindingPointIndex = _param1.ReadByte
         Me.subEntityLook = New EntityLook
         Me.subEntityLook.Deserialize(_param1)
     End Sub

@@ -4,7 +4,7 @@ Public Class SymbioticObjectErrorMessage
     Private _isInitialized As Boolean = False
 
     ''' <summary>
-    ''' This class adds errorrCode on top of the fields it inherits from ObjectErrorMessage.
+    ''' This class adds errorCode on top of the fields it inherits from ObjectErrorMessage.
     ''' </summary>
-    Public errorrCode As Integer
+    Public errorCode As Integer
 End Class
