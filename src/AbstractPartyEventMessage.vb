@@ -17,12 +17,12 @@ Public Class AbstractPartyEventMessage
     ''' <summary>
     ''' The base part is read first, so partyId comes before any field this class adds.
     ''' </summary>
-    Public Overrides Sub Deserialize(ByVal _param1 As BigEndianReader)
-        MyBase.Deserialize(_param1)
-        Me.deserializeAs_AbstractPartyEventMessage(_param1)
+    Public Overrides Sub Deserialize(ByVal reader As BigEndianReader)
+        MyBase.Deserialize(reader)
+        Me.deserializeAs_AbstractPartyEventMessage(reader)
     End Sub
 
-    Public Overridable Sub deserializeAs_AbstractPartyEventMessage(ByVal _param1 As BigEndianReader)
+    Public Overridable Sub deserializeAs_AbstractPartyEventMessage(ByVal reader As BigEndianReader)
     End Sub
 
 End Class

@@ -14,14 +14,14 @@ Public Class AbstractPartyMessage
     ''' Derived classes call this before reading their own fields, so the stream order depends on
     ''' it.
     ''' </summary>
-    Public Overridable Sub Deserialize(ByVal _param1 As BigEndianReader)
-        Me.deserializeAs_AbstractPartyMessage(_param1)
+    Public Overridable Sub Deserialize(ByVal reader As BigEndianReader)
+        Me.deserializeAs_AbstractPartyMessage(reader)
     End Sub
 
-    Public Overridable Sub deserializeAs_AbstractPartyMessage(ByVal _param1 As BigEndianReader)
+    Public Overridable Sub deserializeAs_AbstractPartyMessage(ByVal reader As BigEndianReader)
         ' partyId is a variable-length unsigned int and is the first field for every derived party
         ' message.
-        Me.partyId = _param1.ReadVarUhInt
+        Me.partyId = reader.ReadVarUhInt
     End Sub
 
 End Class

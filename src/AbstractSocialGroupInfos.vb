@@ -9,14 +9,14 @@ Public Class AbstractSocialGroupInfos
     Public Overridable Sub Init()
     End Sub
 
-    Public Overridable Sub Deserialize(ByVal _param1 As BigEndianReader)
-        Me.deserializeAs_AbstractSocialGroupInfos(_param1)
+    Public Overridable Sub Deserialize(ByVal reader As BigEndianReader)
+        Me.deserializeAs_AbstractSocialGroupInfos(reader)
     End Sub
 
     ''' <summary>
     ''' This type reads nothing, so derived types must read all of their own fields.
     ''' </summary>
-    Public Overridable Sub deserializeAs_AbstractSocialGroupInfos(ByVal _param1 As BigEndianReader)
+    Public Overridable Sub deserializeAs_AbstractSocialGroupInfos(ByVal reader As BigEndianReader)
     End Sub
 
 End Class

@@ -11,13 +11,13 @@ Public Class AccessoryPreviewErrorMessage
     Public Overridable Sub Init()
     End Sub
 
-    Public Overridable Sub Deserialize(ByVal _param1 As BigEndianReader)
-        Me.deserializeAs_AccessoryPreviewErrorMessage(_param1)
+    Public Overridable Sub Deserialize(ByVal reader As BigEndianReader)
+        Me.deserializeAs_AccessoryPreviewErrorMessage(reader)
     End Sub
 
-    Public Overridable Sub deserializeAs_AccessoryPreviewErrorMessage(ByVal _param1 As BigEndianReader)
+    Public Overridable Sub deserializeAs_AccessoryPreviewErrorMessage(ByVal reader As BigEndianReader)
         ' The code arrives as a variable-length unsigned short and is widened into the UInteger.
-        Me.error = _param1.ReadVarUhShort
+        Me.error = reader.ReadVarUhShort
     End Sub
 
 End Class

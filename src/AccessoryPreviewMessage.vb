@@ -12,15 +12,15 @@ Public Class AccessoryPreviewMessage
     Public Overridable Sub Init()
     End Sub
 
-    Public Overridable Sub Deserialize(ByVal _param1 As BigEndianReader)
-        Me.deserializeAs_AccessoryPreviewMessage(_param1)
+    Public Overridable Sub Deserialize(ByVal reader As BigEndianReader)
+        Me.deserializeAs_AccessoryPreviewMessage(reader)
     End Sub
 
-    Public Overridable Sub deserializeAs_AccessoryPreviewMessage(ByVal _param1 As BigEndianReader)
+    Public Overridable Sub deserializeAs_AccessoryPreviewMessage(ByVal reader As BigEndianReader)
         ' A fresh look replaces the one made in the constructor, so a reused instance never keeps
         ' old look data.
         Me.look = New EntityLook
-        Me.look.Deserialize(_param1)
+        Me.look.Deserialize(reader)
     End Sub
 
 End Class

@@ -14,18 +14,18 @@ Public Class AccessoryPreviewRequestMessage
     Public Overridable Sub Init()
     End Sub
 
-    Public Overridable Sub Deserialize(ByVal _param1 As BigEndianReader)
-        Me.deserializeAs_AccessoryPreviewRequestMessage(_param1)
+    Public Overridable Sub Deserialize(ByVal reader As BigEndianReader)
+        Me.deserializeAs_AccessoryPreviewRequestMessage(reader)
     End Sub
 
-    Public Overridable Sub deserializeAs_AccessoryPreviewRequestMessage(ByVal param1 As BigEndianReader)
+    Public Overridable Sub deserializeAs_AccessoryPreviewRequestMessage(ByVal reader As BigEndianReader)
         ' The 16-bit count is followed by that many variable-length ids, which are appended to
         ' genericId without clearing it.
-        Dim _loc2_ As Integer = param1.ReadUShort
-        Dim _loc3_ As Integer = 0
-        Do While (_loc3_ < _loc2_)
-            Me.genericId.Add(param1.ReadVarUhInt)
-            _loc3_ += 1
+        Dim count As Integer = reader.ReadUShort
+        Dim i As Integer = 0
+        Do While (i < count)
+            Me.genericId.Add(reader.ReadVarUhInt)
+            i += 1
         Loop
     End Sub
 

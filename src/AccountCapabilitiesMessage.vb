@@ -16,19 +16,19 @@ Public Class AccountCapabilitiesMessage
     Public Overridable Sub Init()
     End Sub
 
-    Public Overridable Sub Deserialize(ByVal _param1 As BigEndianReader)
-        Me.deserializeAs_AccountCapabilitiesMessage(_param1)
+    Public Overridable Sub Deserialize(ByVal reader As BigEndianReader)
+        Me.deserializeAs_AccountCapabilitiesMessage(reader)
     End Sub
 
-    Public Overridable Sub deserializeAs_AccountCapabilitiesMessage(ByVal _param1 As BigEndianReader)
+    Public Overridable Sub deserializeAs_AccountCapabilitiesMessage(ByVal reader As BigEndianReader)
         ' The order must match the stream: fixed 32-bit ints, booleans and one byte, with no
         ' variable-length reads.
-        Me.accountId = _param1.ReadInteger
-        Me.tutorialAvailable = _param1.ReadBoolean
-        Me.breedsVisible = _param1.ReadInteger
-        Me.breedsAvailable = _param1.ReadInteger
+        Me.accountId = reader.ReadInteger
+        Me.tutorialAvailable = reader.ReadBoolean
+        Me.breedsVisible = reader.ReadInteger
+        Me.breedsAvailable = reader.ReadInteger
         ' status is read as a signed byte, so it ranges from -128 to 127.
-        Me.status = _param1.ReadSByte
-        Me.canCreateNewCharacter = _param1.ReadBoolean
+        Me.status = reader.ReadSByte
+        Me.canCreateNewCharacter = reader.ReadBoolean
     End Sub
 End Class

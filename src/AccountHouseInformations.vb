@@ -15,19 +15,19 @@ Public Class AccountHouseInformations
     Public Overridable Sub Init()
     End Sub
 
-    Public Overridable Sub Deserialize(ByVal _param1 As BigEndianReader)
-        Me.deserializeAs_AccountHouseInformations(_param1)
+    Public Overridable Sub Deserialize(ByVal reader As BigEndianReader)
+        Me.deserializeAs_AccountHouseInformations(reader)
     End Sub
 
-    Public Overridable Sub deserializeAs_AccountHouseInformations(ByVal _param1 As BigEndianReader)
-        Me.houseId = _param1.ReadVarUhInt
-        Me.modelId = _param1.ReadVarUhShort
+    Public Overridable Sub deserializeAs_AccountHouseInformations(ByVal reader As BigEndianReader)
+        Me.houseId = reader.ReadVarUhInt
+        Me.modelId = reader.ReadVarUhShort
         ' worldX and worldY are signed 16-bit values in the range -32768 to 32767.
-        Me.worldX = _param1.ReadShort
-        Me.worldY = _param1.ReadShort
+        Me.worldX = reader.ReadShort
+        Me.worldY = reader.ReadShort
         ' mapId arrives as a double and is rounded to Integer, so 2.5 becomes 2, and a value
         ' beyond Integer range throws OverflowException.
-        Me.mapId = _param1.ReadDouble
-        Me.subAreaId = _param1.ReadVarUhShort
+        Me.mapId = reader.ReadDouble
+        Me.subAreaId = reader.ReadVarUhShort
     End Sub
 End Class

@@ -13,20 +13,20 @@ Public Class AccountHouseMessage
     Public Overridable Sub Init()
     End Sub
 
-    Public Overridable Sub Deserialize(ByVal _param1 As BigEndianReader)
-        Me.deserializeAs_AccountHouseMessage(_param1)
+    Public Overridable Sub Deserialize(ByVal reader As BigEndianReader)
+        Me.deserializeAs_AccountHouseMessage(reader)
     End Sub
 
-    Public Overridable Sub deserializeAs_AccountHouseMessage(ByVal param1 As BigEndianReader)
+    Public Overridable Sub deserializeAs_AccountHouseMessage(ByVal reader As BigEndianReader)
         ' The count is an unsigned 16-bit prefix, and each house is read in full before the next
         ' begins.
-        Dim _loc2_ As Integer = param1.ReadUShort()
-        Dim _loc3_ As Integer = 0
-        Do While (_loc3_ < _loc2_)
-            Dim _loc4_ As AccountHouseInformations = New AccountHouseInformations
-            _loc4_.Deserialize(param1)
-            Me.houses.Add(_loc4_)
-            _loc3_ += 1
+        Dim count As Integer = reader.ReadUShort()
+        Dim i As Integer = 0
+        Do While (i < count)
+            Dim house As AccountHouseInformations = New AccountHouseInformations
+            house.Deserialize(reader)
+            Me.houses.Add(house)
+            i += 1
         Loop
     End Sub
 

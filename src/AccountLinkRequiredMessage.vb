@@ -9,14 +9,14 @@ Public Class AccountLinkRequiredMessage
     Public Overridable Sub Init()
     End Sub
 
-    Public Overridable Sub Deserialize(ByVal _param1 As BigEndianReader)
-        Me.deserializeAs_AccountLinkRequiredMessage(_param1)
+    Public Overridable Sub Deserialize(ByVal reader As BigEndianReader)
+        Me.deserializeAs_AccountLinkRequiredMessage(reader)
     End Sub
 
     ''' <summary>
     ''' This message has no payload and its type alone is the signal, so nothing is read.
     ''' </summary>
-    Public Overridable Sub deserializeAs_AccountLinkRequiredMessage(ByVal _param1 As BigEndianReader)
+    Public Overridable Sub deserializeAs_AccountLinkRequiredMessage(ByVal reader As BigEndianReader)
     End Sub
 
 End Class

@@ -13,16 +13,16 @@ Public Class AccountLoggingKickedMessage
     Public Overridable Sub Init()
     End Sub
 
-    Public Overridable Sub Deserialize(ByVal _param1 As BigEndianReader)
-        Me.deserializeAs_AccountLoggingKickedMessage(_param1)
+    Public Overridable Sub Deserialize(ByVal reader As BigEndianReader)
+        Me.deserializeAs_AccountLoggingKickedMessage(reader)
     End Sub
 
-    Public Overridable Sub deserializeAs_AccountLoggingKickedMessage(ByVal _param1 As BigEndianReader)
+    Public Overridable Sub deserializeAs_AccountLoggingKickedMessage(ByVal reader As BigEndianReader)
         ' The three fields are variable-length shorts read in the order days, hours, minutes, and
         ' reordering them breaks the layout.
-        Me.days = _param1.ReadVarUhShort
-        Me.hours = _param1.ReadVarUhShort
-        Me.minutes = _param1.ReadVarUhShort
+        Me.days = reader.ReadVarUhShort
+        Me.hours = reader.ReadVarUhShort
+        Me.minutes = reader.ReadVarUhShort
     End Sub
 
 End Class

@@ -4,13 +4,13 @@ Public Class AdditionalTaxCollectorInformations
     Public collectorCallerName As String
     Public [date] As UInteger
 
-    Public Overridable Sub Deserialize(ByVal _param1 As BigEndianReader)
-        Me.deserializeAs_AdditionalTaxCollectorInformations(_param1)
+    Public Overridable Sub Deserialize(ByVal reader As BigEndianReader)
+        Me.deserializeAs_AdditionalTaxCollectorInformations(reader)
     End Sub
 
-    Public Overridable Sub deserializeAs_AdditionalTaxCollectorInformations(ByVal _param1 As BigEndianReader)
-        Me.collectorCallerName = _param1.ReadUTF
-        Me.date = _param1.ReadInteger
+    Public Overridable Sub deserializeAs_AdditionalTaxCollectorInformations(ByVal reader As BigEndianReader)
+        Me.collectorCallerName = reader.ReadUTF
+        Me.date = reader.ReadInteger
     End Sub
 
 End Class

@@ -11,15 +11,15 @@ Public guildLevel As UInteger
 ''' <summary>
 ''' The base part is read first, then the guild's own fields.
 ''' </summary>
-Public Overrides Sub Deserialize(ByVal _param1 As BigEndianReader)
-    MyBase.Deserialize(_param1)
-    Me.deserializeAs_BasicGuildInformations(_param1)
+Public Overrides Sub Deserialize(ByVal reader As BigEndianReader)
+    MyBase.Deserialize(reader)
+    Me.deserializeAs_BasicGuildInformations(reader)
 End Sub
 
-Public Overridable Sub deserializeAs_BasicGuildInformations(ByVal _param1 As BigEndianReader)
-    Me.guildId = _param1.ReadVarUhInt
-    Me.guildName = _param1.ReadUTF
-    Me.guildLevel = _param1.ReadByte
+Public Overridable Sub deserializeAs_BasicGuildInformations(ByVal reader As BigEndianReader)
+    Me.guildId = reader.ReadVarUhInt
+    Me.guildName = reader.ReadUTF
+    Me.guildLevel = reader.ReadByte
 End Sub
 
 

@@ -17,26 +17,26 @@ Public Class EntityLook
         subentities = New List(Of SubEntity)()
     End Sub
 
-    Public Overridable Sub Deserialize(ByVal _param1 As BigEndianReader)
-        Me.deserializeAs_EntityLook(_param1)
+    Public Overridable Sub Deserialize(ByVal reader As BigEndianReader)
+        Me.deserializeAs_EntityLook(reader)
     End Sub
 
-    Public Overridable Sub deserializeAs_EntityLook(ByVal param1 As BigEndianReader)
+    Public Overridable Sub deserializeAs_EntityLook(ByVal reader As BigEndianReader)
         ' Each list is an unsigned 16-bit count followed by its entries.
-        Me.bonesId = param1.ReadVarUhShort
-        For _loc2_ As Integer = 1 To param1.ReadUShort
-            Me.skins.Add(param1.ReadVarUhShort)
+        Me.bonesId = reader.ReadVarUhShort
+        For i As Integer = 1 To reader.ReadUShort
+            Me.skins.Add(reader.ReadVarUhShort)
         Next
-        For _loc2_ As Integer = 1 To param1.ReadUShort
-            Me.indexedColors.Add(param1.ReadInteger)
+        For i As Integer = 1 To reader.ReadUShort
+            Me.indexedColors.Add(reader.ReadInteger)
         Next
-        For _loc2_ As Integer = 1 To param1.ReadUShort
-            Me.scales.Add(param1.ReadVarShort)
+        For i As Integer = 1 To reader.ReadUShort
+            Me.scales.Add(reader.ReadVarShort)
         Next
-        For _loc2_ As Integer = 1 To param1.ReadUShort
-            Dim _loc3_ As SubEntity = New SubEntity
-            _loc3_.Deserialize(param1)
-            Me.subentities.Add(_loc3_)
+        For i As Integer = 1 To reader.ReadUShort
+            Dim entity As SubEntity = New SubEntity
+            entity.Deserialize(reader)
+            Me.subentities.Add(entity)
         Next
     End Sub
 

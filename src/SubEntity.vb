@@ -8,14 +8,14 @@ Public Class SubEntity
     ''' </summary>
     Public subEntityLook As EntityLook
 
-    Public Overridable Sub Deserialize(ByVal _param1 As BigEndianReader)
-        Me.deserializeAs_SubEntity(_param1)
+    Public Overridable Sub Deserialize(ByVal reader As BigEndianReader)
+        Me.deserializeAs_SubEntity(reader)
     End Sub
 
-    Public Overridable Sub deserializeAs_SubEntity(ByVal _param1 As BigEndianReader)
-        Me.bindingPointCategory = _param1.ReadByte
-        Me.bindingPointIndex = _param1.ReadByte
+    Public Overridable Sub deserializeAs_SubEntity(ByVal reader As BigEndianReader)
+        Me.bindingPointCategory = reader.ReadByte
+        Me.bindingPointIndex = reader.ReadByte
         Me.subEntityLook = New EntityLook
-        Me.subEntityLook.Deserialize(_param1)
+        Me.subEntityLook.Deserialize(reader)
     End Sub
 End Class

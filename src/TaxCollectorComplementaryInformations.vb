@@ -6,10 +6,10 @@ Public Class TaxCollectorComplementaryInformations
     Inherits NetworkType
     Public Property ProtocolID As Integer
 
-    Public Overridable Sub Deserialize(ByVal _param1 As BigEndianReader)
-        Me.deserializeAs_TaxCollectorComplementaryInformations(_param1)
+    Public Overridable Sub Deserialize(ByVal reader As BigEndianReader)
+        Me.deserializeAs_TaxCollectorComplementaryInformations(reader)
     End Sub
 
-    Public Overridable Sub deserializeAs_TaxCollectorComplementaryInformations(ByVal _param1 As BigEndianReader)
+    Public Overridable Sub deserializeAs_TaxCollectorComplementaryInformations(ByVal reader As BigEndianReader)
     End Sub
 End Class

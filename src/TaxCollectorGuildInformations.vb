@@ -7,14 +7,14 @@ Public Class TaxCollectorGuildInformations
     Public Shadows Property ProtocolID As Integer
     Public guild As BasicGuildInformations
 
-    Public Overrides Sub Deserialize(ByVal _param1 As BigEndianReader)
-        MyBase.Deserialize(_param1)
-        Me.deserializeAs_TaxCollectorGuildInformations(_param1)
+    Public Overrides Sub Deserialize(ByVal reader As BigEndianReader)
+        MyBase.Deserialize(reader)
+        Me.deserializeAs_TaxCollectorGuildInformations(reader)
     End Sub
 
-    Public Overridable Sub deserializeAs_TaxCollectorGuildInformations(ByVal _param1 As BigEndianReader)
+    Public Overridable Sub deserializeAs_TaxCollectorGuildInformations(ByVal reader As BigEndianReader)
         Me.guild = New BasicGuildInformations
-        Me.guild.Deserialize(_param1)
+        Me.guild.Deserialize(reader)
     End Sub
 
 End Class

@@ -20,38 +20,38 @@ Public Class TaxCollectorInformations
         complements = New List(Of TaxCollectorComplementaryInformations)()
     End Sub
 
-    Public Overridable Sub Deserialize(ByVal _param1 As BigEndianReader)
-        Me.deserializeAs_TaxCollectorInformations(_param1)
+    Public Overridable Sub Deserialize(ByVal reader As BigEndianReader)
+        Me.deserializeAs_TaxCollectorInformations(reader)
     End Sub
 
-    Public Overridable Sub deserializeAs_TaxCollectorInformations(ByVal param1 As BigEndianReader)
-        Me.uniqueId = param1.ReadInteger
-        Me.firtNameId = param1.ReadVarUhShort
-        Me.lastNameId = param1.ReadVarUhShort
+    Public Overridable Sub deserializeAs_TaxCollectorInformations(ByVal reader As BigEndianReader)
+        Me.uniqueId = reader.ReadInteger
+        Me.firtNameId = reader.ReadVarUhShort
+        Me.lastNameId = reader.ReadVarUhShort
         Me.additionalInfos = New AdditionalTaxCollectorInformations
-        Me.additionalInfos.Deserialize(param1)
-        Me.worldX = param1.ReadShort
-        Me.worldY = param1.ReadShort
-        Me.subAreaId = param1.ReadVarUhShort
-        Me.state = param1.ReadByte
+        Me.additionalInfos.Deserialize(reader)
+        Me.worldX = reader.ReadShort
+        Me.worldY = reader.ReadShort
+        Me.subAreaId = reader.ReadVarUhShort
+        Me.state = reader.ReadByte
         Me.look = New EntityLook
-        Me.look.Deserialize(param1)
+        Me.look.Deserialize(reader)
         ' Each complement is preceded by the type id that says which kind it is.
-        For _loc2_ As Integer = 1 To param1.ReadUShort
-            Dim _loc3_ As UShort = param1.ReadUShort
-            Dim _loc4_ As TaxCollectorComplementaryInformations
-            Select Case _loc3_
+        For i As Integer = 1 To reader.ReadUShort
+            Dim typeId As UShort = reader.ReadUShort
+            Dim complement As TaxCollectorComplementaryInformations
+            Select Case typeId
                 Case 448
-                    _loc4_ = New TaxCollectorComplementaryInformations
+                    complement = New TaxCollectorComplementaryInformations
                 Case 372
-                    _loc4_ = New TaxCollectorLootInformations
+                    complement = New TaxCollectorLootInformations
                 Case 446
-                    _loc4_ = New TaxCollectorGuildInformations
+                    complement = New TaxCollectorGuildInformations
                 Case Else
-                    Throw New Exception("Unknown TaxCollectorComplementaryInformations type id " & _loc3_ & ".")
+                    Throw New Exception("Unknown TaxCollectorComplementaryInformations type id " & typeId & ".")
             End Select
-            _loc4_.Deserialize(param1)
-            Me.complements.Add(_loc4_)
+            complement.Deserialize(reader)
+            Me.complements.Add(complement)
         Next
     End Sub
 End Class

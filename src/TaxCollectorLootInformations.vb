@@ -10,15 +10,15 @@ Public Class TaxCollectorLootInformations
     Public pods As UInteger
     Public itemsValue As UInteger
 
-    Public Overrides Sub Deserialize(ByVal _param1 As BigEndianReader)
-        MyBase.Deserialize(_param1)
-        Me.deserializeAs_TaxCollectorLootInformations(_param1)
+    Public Overrides Sub Deserialize(ByVal reader As BigEndianReader)
+        MyBase.Deserialize(reader)
+        Me.deserializeAs_TaxCollectorLootInformations(reader)
     End Sub
 
-    Public Overridable Sub deserializeAs_TaxCollectorLootInformations(ByVal _param1 As BigEndianReader)
-        Me.kamas = _param1.ReadVarUhInt
-        Me.experience = _param1.ReadVarUhLong
-        Me.pods = _param1.ReadVarUhInt
-        Me.itemsValue = _param1.ReadVarUhInt
+    Public Overridable Sub deserializeAs_TaxCollectorLootInformations(ByVal reader As BigEndianReader)
+        Me.kamas = reader.ReadVarUhInt
+        Me.experience = reader.ReadVarUhLong
+        Me.pods = reader.ReadVarUhInt
+        Me.itemsValue = reader.ReadVarUhInt
     End Sub
 End Class
