@@ -235,7 +235,7 @@ Public Class ObjectsAddedMessage
     End Sub
 
     Public Sub Deserialize(ByVal reader As FastReader)
-        Dim count As UInteger = CUInt(reader.ReadUShort())
+        Dim count As UInteger = reader.ReadUShort()
         Dim i As UInteger = 0
         ' A count of zero leaves the list unchanged.
         Do While i < count
@@ -363,7 +363,7 @@ Public Class ObtainedItemWithBonusMessage
     Public Overrides Sub Deserialize(re As FastReader)
         ' Reads the base fields itself in base order before bonusQuantity, mirroring
         ' Serialize.
-        Me.genericId = CUInt(ReadUnsignedShort(re))
+        Me.genericId = ReadUnsignedShort(re)
         If (Me.genericId < 0) Then
             Throw New Exception("Forbidden value (" & Me.genericId.ToString() & ") on element of ObtainedItemWithBonusMessage.genericId.")
         End If
@@ -387,12 +387,12 @@ Public Class OnConnectionEventMessage
 
     Public Sub Serialize(ByVal writer As FastReader)
         ' eventType is sent as one byte.
-        writer.WriteByte(CSByte(IL2Utils.ToSByte(eventType)))
+        writer.WriteByte(IL2Utils.ToSByte(eventType))
     End Sub
 
     Public Sub Deserialize(ByVal reader As FastReader)
         ' A single byte, so eventType ends up between 0 and 255 on read.
-        eventType = CUInt(reader.ReadByte())
+        eventType = reader.ReadByte()
         If (eventType < 0) Then
             Throw New Exception("Forbidden value (" & eventType.ToString() & ") on element of OnConnectionEventMessage.eventType.")
         End If
@@ -433,7 +433,7 @@ Public Class OrnamentGainedMessage
     Public Sub Deserialize(re As FastReader)
         ' The mask keeps only the low 16 bits, so ornamentId stays in 0 to 65535; for example
         ' 65535 And 65535 is 65535.
-        ornamentId = (ReadUnsignedShort(re) And 65535)
+        ornamentId = (ReadUnsignedShort(re) And UShort.MaxValue)
         If (ornamentId < 0) Then
             Throw New Exception("Forbidden value (" & ornamentId & ") on element of OrnamentGainedMessage.ornamentId.")
         End If
