@@ -13,7 +13,7 @@ Public Enum SpellShapeEnum
     P = 80
     Plus = 43
     Q = 81
-    [Sharp] = 35
+    Sharp = 35
     Slash = 47
     Star = 42
     T = 84

@@ -6,5 +6,5 @@ Public Class SpouseInformationsMessage
     ''' <summary>
     ''' spouse is typed as Object, so the reader must cast it to a concrete type before use.
     ''' </summary>
-    Public spouse As [Object]
+    Public spouse As Object
 End Class

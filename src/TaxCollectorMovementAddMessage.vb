@@ -6,5 +6,5 @@ Public Class TaxCollectorMovementAddMessage
     ''' <summary>
     ''' informations is typed as Object, so the reader must cast it before use.
     ''' </summary>
-    Public informations As [Object]
+    Public informations As Object
 End Class
