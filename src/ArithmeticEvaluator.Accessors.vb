@@ -23,8 +23,8 @@ Partial Public Class ArithmeticEvaluator
 
         Dim _byteValue As Byte
 
-        Sub New(a As Byte)
-            Me._byteValue = a
+        Sub New(value As Byte)
+            Me._byteValue = value
         End Sub
 
         Public Overrides Function Clone() As DecodeItem
@@ -35,8 +35,8 @@ Partial Public Class ArithmeticEvaluator
             Return _byteValue
         End Function
 
-        Public Overrides Sub SetValue(a As Object)
-            Me._byteValue = Convert.ToByte(a)
+        Public Overrides Sub SetValue(value As Object)
+            Me._byteValue = Convert.ToByte(value)
         End Sub
 
         Public Overrides Function ToObjectTarget() As ConvertibleBase
@@ -76,8 +76,8 @@ Partial Public Class ArithmeticEvaluator
 
         Dim _sbyteValue As SByte
 
-        Sub New(a As SByte)
-            Me._sbyteValue = a
+        Sub New(value As SByte)
+            Me._sbyteValue = value
         End Sub
 
         Public Overrides Function Clone() As DecodeItem
@@ -88,8 +88,8 @@ Partial Public Class ArithmeticEvaluator
             Return _sbyteValue
         End Function
 
-        Public Overrides Sub SetValue(a As Object)
-            Me._sbyteValue = Convert.ToSByte(a)
+        Public Overrides Sub SetValue(value As Object)
+            Me._sbyteValue = Convert.ToSByte(value)
         End Sub
 
         Public Overrides Function ToObjectTarget() As ConvertibleBase
@@ -137,8 +137,8 @@ Partial Public Class ArithmeticEvaluator
             Return _uintValue
         End Function
 
-        Public Overrides Sub SetValue(a As Object)
-            Me._uintValue = Convert.ToUInt32(a)
+        Public Overrides Sub SetValue(value As Object)
+            Me._uintValue = Convert.ToUInt32(value)
         End Sub
 
         Public Overrides Function ToObjectTarget() As ConvertibleBase
@@ -188,8 +188,8 @@ Partial Public Class ArithmeticEvaluator
             Return _ulongValue
         End Function
 
-        Public Overrides Sub SetValue(a As Object)
-            _ulongValue = Convert.ToUInt64(a)
+        Public Overrides Sub SetValue(value As Object)
+            _ulongValue = Convert.ToUInt64(value)
         End Sub
 
         Public Overrides Function ToObjectTarget() As ConvertibleBase
@@ -252,8 +252,8 @@ Partial Public Class ArithmeticEvaluator
             Return _objectValue
         End Function
 
-        Public Overrides Sub SetValue(a As Object)
-            _objectValue = a
+        Public Overrides Sub SetValue(value As Object)
+            _objectValue = value
         End Sub
 
         Public Overrides Function HasValue() As Boolean
@@ -271,12 +271,12 @@ Partial Public Class ArithmeticEvaluator
 
         Dim _innerAccessor As DecodeItem
 
-        Private Shared Function CreateFromObject(a As Object) As DecodeItem
+        Private Shared Function CreateFromObject(value As Object) As DecodeItem
             Dim result As IntPtr
 
             ' A null pointer maps to zero instead of being passed to Pointer.Unbox.
-            If a IsNot Nothing Then
-                result = New IntPtr(Reflection.Pointer.Unbox(a))
+            If value IsNot Nothing Then
+                result = New IntPtr(Reflection.Pointer.Unbox(value))
             Else
                 result = IntPtr.Zero
             End If
@@ -316,12 +316,12 @@ Partial Public Class ArithmeticEvaluator
             Return _referenceValue
         End Function
 
-        Public Overrides Sub SetValue(a As Object)
-            _referenceValue = a
+        Public Overrides Sub SetValue(value As Object)
+            _referenceValue = value
 
             ' The numeric holder is rebuilt on every write, so the conversions below always match
             ' the current pointer.
-            _innerAccessor = CreateFromObject(a)
+            _innerAccessor = CreateFromObject(value)
         End Sub
 
         Public Overrides Function HasValue() As Boolean
@@ -405,15 +405,15 @@ Partial Public Class ArithmeticEvaluator
         ''' Nothing is accepted and kept as is. Any non-null reference type is rejected with
         ''' ArgumentException, the same rule SetValue enforces.
         ''' </summary>
-        Public Sub New(a As Object)
-            If a IsNot Nothing Then
+        Public Sub New(value As Object)
+            If value IsNot Nothing Then
 
-                If Not (TypeOf a Is ValueType) Then
+                If Not (TypeOf value Is ValueType) Then
                     Throw New ArgumentException
                 End If
             End If
 
-            _structValue = a
+            _structValue = value
 
         End Sub
 
@@ -444,12 +444,12 @@ Partial Public Class ArithmeticEvaluator
             Return _structValue
         End Function
 
-        Public Overrides Sub SetValue(a As Object)
-            If a IsNot Nothing AndAlso Not (TypeOf a Is ValueType) Then
+        Public Overrides Sub SetValue(value As Object)
+            If value IsNot Nothing AndAlso Not (TypeOf value Is ValueType) Then
                 Throw New ArgumentException
             End If
 
-            _structValue = a
+            _structValue = value
         End Sub
 
     End Class
@@ -467,9 +467,9 @@ Partial Public Class ArithmeticEvaluator
             Return _arrayValue
         End Function
 
-        Public Overrides Sub SetValue(a As Object)
+        Public Overrides Sub SetValue(value As Object)
             ' Nothing is accepted; a non-array value throws InvalidCastException.
-            _arrayValue = CType(a, Array)
+            _arrayValue = CType(value, Array)
         End Sub
 
         Public Overrides Function HasValue() As Boolean
@@ -511,8 +511,8 @@ Partial Public Class ArithmeticEvaluator
             Return _wrappedAccessor.GetValue()
         End Function
 
-        Public Overrides Sub SetValue(a As Object)
-            _wrappedAccessor.SetValue(a)
+        Public Overrides Sub SetValue(value As Object)
+            _wrappedAccessor.SetValue(value)
         End Sub
 
         ''' <summary>
@@ -522,8 +522,8 @@ Partial Public Class ArithmeticEvaluator
             Return _wrappedAccessor IsNot Nothing
         End Function
 
-        Public Overrides Sub SetFieldValue(a As FieldInfo, value As Object)
-            _wrappedAccessor.SetFieldValue(a, value)
+        Public Overrides Sub SetFieldValue(field As FieldInfo, value As Object)
+            _wrappedAccessor.SetFieldValue(field, value)
         End Sub
 
     End Class
@@ -548,11 +548,11 @@ Partial Public Class ArithmeticEvaluator
             Throw New InvalidOperationException
         End Function
 
-        Public Overrides Sub SetValue(a As Object)
+        Public Overrides Sub SetValue(value As Object)
             Throw New InvalidOperationException
         End Sub
 
-        Public Overrides Sub SetFieldValue(a As FieldInfo, value As Object)
+        Public Overrides Sub SetFieldValue(field As FieldInfo, value As Object)
             Throw New InvalidOperationException
         End Sub
 
@@ -582,8 +582,8 @@ Partial Public Class ArithmeticEvaluator
         ''' the second. The second therefore sees the value after the first has converted or copied
         ''' it. Swapping the two steps would hand the second the old value.
         ''' </summary>
-        Public Overrides Sub SetValue(a As Object)
-            _firstAccessor.SetValue(a)
+        Public Overrides Sub SetValue(value As Object)
+            _firstAccessor.SetValue(value)
             _secondAccessor.SetValue(_firstAccessor.GetValue())
         End Sub
 
@@ -615,10 +615,10 @@ Partial Public Class ArithmeticEvaluator
             Return _fieldInfo.GetValue(_ownerAccessor.GetValue())
         End Function
 
-        Public Overrides Sub SetValue(a As Object)
+        Public Overrides Sub SetValue(value As Object)
             ' The write goes through the owner, so an owner holding a boxed struct can put the
             ' updated copy back where it came from.
-            _ownerAccessor.SetFieldValue(_fieldInfo, a)
+            _ownerAccessor.SetFieldValue(_fieldInfo, value)
         End Sub
 
     End Class
@@ -642,7 +642,7 @@ Partial Public Class ArithmeticEvaluator
             Return _array.GetValue(_index)
         End Function
 
-        Public Overrides Sub SetValue(a As Object)
+        Public Overrides Sub SetValue(value As Object)
 
             ' Array.SetValue does not widen or narrow boxed numbers, so the value is first
             ' converted to the element type. For example, an Int32 5 stored into a Byte array
@@ -653,45 +653,45 @@ Partial Public Class ArithmeticEvaluator
             Select Case array_type
 
                 Case TypeCode.Char
-                    a = Convert.ToChar(a)
+                    value = Convert.ToChar(value)
 
                 Case TypeCode.SByte
-                    a = Convert.ToSByte(a)
+                    value = Convert.ToSByte(value)
 
                 Case TypeCode.Byte
-                    a = Convert.ToByte(a)
+                    value = Convert.ToByte(value)
 
                 Case TypeCode.Int16
-                    a = Convert.ToInt16(a)
+                    value = Convert.ToInt16(value)
 
                 Case TypeCode.UInt16
-                    a = Convert.ToUInt16(a)
+                    value = Convert.ToUInt16(value)
 
                 Case TypeCode.Int32
-                    a = Convert.ToInt32(a)
+                    value = Convert.ToInt32(value)
 
                 Case TypeCode.UInt32
-                    a = Convert.ToUInt32(a)
+                    value = Convert.ToUInt32(value)
 
                 Case TypeCode.Int64
-                    a = Convert.ToInt64(a)
+                    value = Convert.ToInt64(value)
 
                 Case TypeCode.UInt64
-                    a = Convert.ToUInt64(a)
+                    value = Convert.ToUInt64(value)
 
             End Select
 
-            _array.SetValue(a, _index)
+            _array.SetValue(value, _index)
 
         End Sub
 
-        Public Overrides Sub SetFieldValue(a As FieldInfo, value As Object)
+        Public Overrides Sub SetFieldValue(field As FieldInfo, value As Object)
             ' For a value-type element, GetValue returns a boxed copy, so setting the field
             ' changes only that copy. Writing the box back with SetValue is what makes the change
             ' reach the array. Reference-type elements are changed in place and need no
             ' write-back.
             Dim v As Object = GetValue()
-            a.SetValue(v, value)
+            field.SetValue(v, value)
             If TypeOf v Is ValueType Then
                 SetValue(v)
             End If
@@ -712,10 +712,10 @@ Partial Public Class ArithmeticEvaluator
             Return _methodBase
         End Function
 
-        Public Overrides Sub SetValue(a As Object)
+        Public Overrides Sub SetValue(value As Object)
             ' Nothing is accepted; any object that is not a MethodBase throws
             ' InvalidCastException.
-            _methodBase = CType(a, MethodBase)
+            _methodBase = CType(value, MethodBase)
         End Sub
 
         Public Overrides Function HasValue() As Boolean
@@ -736,11 +736,11 @@ Partial Public Class ArithmeticEvaluator
 
         Dim _inner As DecodeItem
 
-        Private Shared Function CreateFromIntPtr(a As IntPtr) As DecodeItem
+        Private Shared Function CreateFromIntPtr(value As IntPtr) As DecodeItem
             If IntPtr.Size = 4 Then
-                Return New Int32Value(a.ToInt32)
+                Return New Int32Value(value.ToInt32)
             Else
-                Return New Int64Value(a.ToInt64)
+                Return New Int64Value(value.ToInt64)
             End If
         End Function
 
@@ -758,9 +758,9 @@ Partial Public Class ArithmeticEvaluator
             Return _pointer
         End Function
 
-        Public Overrides Sub SetValue(a As Object)
+        Public Overrides Sub SetValue(value As Object)
             ' DirectCast accepts only a boxed IntPtr; any other type throws InvalidCastException.
-            _pointer = DirectCast(a, IntPtr)
+            _pointer = DirectCast(value, IntPtr)
 
             ' Rebuilt on every write, as in PointerValue, and GetTypeCode reports this holder's
             ' type code.
