@@ -1,5 +1,5 @@
 ''' <summary>
-''' ready defaults to False and steep to 0 until assigned.
+''' ready defaults to False and step to 0 until assigned.
 ''' </summary>
 Public Class ExchangeReadyMessage
     Inherits NetworkMessage
@@ -14,7 +14,7 @@ Public Class ExchangeReadyMessage
     ''' Gets or sets the protocol message fields.
     ''' </summary>
     Public ready As Boolean
-    Public steep As UInteger
+    Public [step] As UInteger
 
 #End Region
 

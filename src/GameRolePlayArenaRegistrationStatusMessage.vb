@@ -5,12 +5,12 @@ Public Class GameRolePlayArenaRegistrationStatusMessage
         Private _isInitialized As Boolean
 
         ''' <summary>
-        ''' registered, steep and battleMode are independent fields; nothing here keeps them
+        ''' registered, step and battleMode are independent fields; nothing here keeps them
         ''' consistent.
         ''' </summary>
         Public registered As Boolean
 
-        Public steep As UInteger
+        Public [step] As UInteger
 
         Public battleMode As UInteger
 

@@ -26,6 +26,6 @@ Public Class GameServerInformations
 
         Public [date] As Double
 
-        Public _name As String
+        Public name As String
 
     End Class
